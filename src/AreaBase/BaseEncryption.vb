@@ -21,7 +21,7 @@ Namespace AreaBase
         ''' False, with Data unchanged, when the file is missing, the key is wrong or the content
         ''' does not parse.
         ''' </summary>
-        Public Function Read() As Boolean
+        Public Overridable Function Read() As Boolean
             Try
                 If Not IO.File.Exists(FileName) Then Return False
                 Dim strXml As String = ModuleAES.Decrypt(IO.File.ReadAllText(FileName), "YOUR_KEY_PREFIX-" + CryptoKEY)
@@ -35,7 +35,7 @@ Namespace AreaBase
             End Try
         End Function
 
-        Public Function Save() As Boolean
+        Public Overridable Function Save() As Boolean
             Try
                 Dim serializer As New Xml.Serialization.XmlSerializer(GetType(T))
                 Using writer As New IO.StringWriter
