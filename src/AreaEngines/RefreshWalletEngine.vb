@@ -176,7 +176,7 @@ Namespace AreaEngines
                     sbDeleteRecoveryFile()
 
                     'deve cancellare dal registro transazioni.
-                    ServerAccount.CompleteTrascription(WalletData.Data.ID, WalletData.CryptoKEY)
+                    ServerAccount.CompleteTrascription("<SERVICE_AUTHORIZATION_CODE>", WalletData.Data.ID)
                     Return True
                 Else
                     Return False
