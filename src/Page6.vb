@@ -343,7 +343,7 @@ Public Class Page6
             btnPrintWallet.Enabled = True
 
             Try
-                Dim barcodeWriter As ZXing.IBarcodeWriter = New ZXing.BarcodeWriter With {.Format = ZXing.BarcodeFormat.QR_CODE}
+                Dim barcodeWriter As ZXing.IBarcodeWriter(Of Bitmap) = New ZXing.BarcodeWriter With {.Format = ZXing.BarcodeFormat.QR_CODE}
                 Dim resultBitmap As Bitmap
                 ' The QR code encodes the wallet ID. If encoding fails the picture stays empty and
                 ' printing passes Nothing as QrCode.
