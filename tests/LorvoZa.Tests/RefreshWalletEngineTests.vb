@@ -36,6 +36,8 @@ Public Class RefreshWalletEngineTests
             wallet.CurrentOperationList.Data.Add(New OperationEngine.SingleOperation.Operation With {.Date = #1/1/2026#.AddDays(i), .Amount = "0"})
         Next
         Assert.True(wallet.Save())
+        Dim fromDate As Date = wallet.CurrentOperationList.MinDate
+        Dim toDate As Date = wallet.CurrentOperationList.MaxDate
 
         Dim coin As LorvoZa.CHCServiceClusterCoin.ClusterCoinSoapClient = LorvoZa.ModuleMain.CacheServer.ConnectService("clustercoin", wallet.Data.ID, False)
         Dim request As New LorvoZa.CHCServiceClusterCoin.AcquireClusterCoinToWalletData With {.AuthorizationToken = "t", .ClusterCoinAddress = "CC-0004-DELTA", .ClusterCoinKEY = "delta-key-70", .WalletAddress = wallet.Data.ID}
@@ -45,7 +47,8 @@ Public Class RefreshWalletEngineTests
         Assert.Equal("570", wallet.Data.BalanceAvailable)
         Dim archived = wallet.ArchiveOperationList.Data.Single()
         Assert.Equal(firstList, archived.FileName)
-        Assert.Equal(#1/1/2026#.AddDays(OperationEngine.PageFile), archived.ToDate)
+        Assert.Equal(fromDate, archived.FromDate)
+        Assert.Equal(toDate, archived.ToDate)
         Assert.Equal("70", wallet.CurrentOperationList.Data.Single().Amount)
         Assert.NotEqual(firstList, wallet.CurrentOperationList.FileName)
 
