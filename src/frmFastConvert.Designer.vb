@@ -133,7 +133,7 @@ Partial Class frmFastConvert
         Me.sfAmount.NumericValue = 0.0R
         Me.sfAmount.NumOfDecimal = 0
         Me.sfAmount.RAWValue = "€ 0"
-        Me.sfAmount.Size = New System.Drawing.Size(402, 21)
+        Me.sfAmount.Size = New System.Drawing.Size(377, 21)
         Me.sfAmount.TabIndex = 1
         Me.sfAmount.Type = SpecialField.FieldType.Currency
         '

@@ -86,8 +86,8 @@ Public Class frmFastConvert
             lblSymbolFrom.Text = ChangeCurrency.CurrencyContro
             lblSymbolTo.Text = "CHCS"
             sfAmount.SymbolCurrency = ChangeCurrency.SimbolContro
-            sfAmount.RefreshMask()
         End If
+        sfAmount.RefreshMask()
         sbConvertValue()
     End Sub
 
@@ -101,9 +101,8 @@ Public Class frmFastConvert
             Dim dblValue As Double = sfAmount.NumericValue
 
             If m_bln_Primary Then
-                ' The value is passed on unconverted, and Not m_bln_Primary is always False in
-                ' this branch.
-                lblBalanceAfterValue.Text = ShowCurrencyValue(CStr(dblValue), Not m_bln_Primary, TriState.True, False, "")
+                ' ShowCurrencyValue converts the coins into the currency that is not CHCS.
+                lblBalanceAfterValue.Text = ShowCurrencyValue(CStr(dblValue), Not ChangeCurrency.IsSubject, TriState.True, False, "")
             Else
                 ' Converts counter-currency into coins by dividing by the rate: 50 at a rate of 2
                 ' gives 25 coins.
