@@ -63,7 +63,7 @@ Public Class Page6
             ' later.
             lblCostOfOperation.Text = lblCostOfOperation.Text.ToString.Replace("%TotalCost%", fnGetTotalCost)
             lblTimeOperation.Text = TranslateResource("WalletCreateNew.Page6.OperationTime", lblTimeOperation.Text)
-            lblWalletID.Text = TranslateResource("WalletCreateNew.Page6.WalletID", lblWalletID.Text) + ":---"
+            lblWalletID.Text = TranslateResource("WalletCreateNew.Page6.WalletID", "Address") + ": ---"
         Catch ex As Exception
 
         End Try
@@ -337,7 +337,7 @@ Public Class Page6
         End If
 
         If bolOK Then
-            lblWalletID.Text = TranslateResource("WalletCreateNew.Page6.WalletID", lblWalletID.Text) + ": " + m_cls_WalletData.Data.ID
+            lblWalletID.Text = TranslateResource("WalletCreateNew.Page6.WalletID", "Address") + ": " + m_cls_WalletData.Data.ID
             ' Printing is enabled as soon as remote creation succeeds, before the existence check
             ' and the local save.
             btnPrintWallet.Enabled = True

@@ -37,7 +37,7 @@ Public Class PrintWalletCreatedEngine
             Dim g As Graphics = e.Graphics()
 
             'QR Code
-            g.DrawImage(Parent.QrCode, New Rectangle(20, 20, 180, 180))
+            g.DrawImage(Parent.QrCode, New Rectangle(20, 20, 130, 130))
 
             'Date Print
             g.DrawString(TranslateResource("PrintCreateNew.PrintDate", "Print Date") & ": " & Now.ToString("dd MMM yyyy"), Parent.ReportSupportFontUltraMin, Brushes.Black, 550, 50)
