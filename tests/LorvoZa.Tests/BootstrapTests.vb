@@ -47,4 +47,15 @@ Public Class BootstrapTests
         Assert.Equal(IO.Path.GetTempPath().Trim, DataPath)
     End Sub
 
+    <Fact>
+    Public Sub SplashFindsTheSettingsBeforeTheMainFormAndClearsSplashOnWhenGone()
+        Bootstrap = New LorvoZa.AreaBootstrap.BootstrapEngine
+        Dim splash As New LorvoZa.frmSplashScreen
+        Assert.True(Bootstrap.SplashOn)
+        Assert.True(Bootstrap.Complete)
+        splash.Show()
+        splash.Dispose()
+        Assert.False(Bootstrap.SplashOn)
+    End Sub
+
 End Class
