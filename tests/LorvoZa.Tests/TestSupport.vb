@@ -17,6 +17,10 @@ Public Module TestSupport
     End Property
 
     Public Function UseStub(Optional ByVal dnsUrl As String = Nothing) As String
+        ' As My.MyApplication does at start: under Mono a service call waits on the WinForms
+        ' synchronization context and, on the UI thread, can hang until its timeout.
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         LorvoZa.ModuleMain.Settings = New SettingsEngine
         LorvoZa.ModuleMain.Settings.Data.URL_Main_DNS = If(dnsUrl, StubUrl)
         LorvoZa.ModuleMain.Settings.Data.UseCurrency = "CHCS"

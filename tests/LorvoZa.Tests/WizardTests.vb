@@ -14,11 +14,6 @@ Public Class WizardTests
         TestSupport.UseStub()
         RefreshChangeSetting()
         Settings.Data.DontShowCreateWalletInformation = skipInformation
-        ' Under Mono, with the WinForms synchronization context installed and DialogAnswerer's timer
-        ' running, a service call now and then waits out its one-minute timeout; from here on no
-        ' form installs it.
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         Dim wizard As New frmWalletCreateNew
         wizard.Show()
         Return wizard
