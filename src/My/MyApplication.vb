@@ -21,6 +21,9 @@ Namespace My
         Protected Overrides Function OnInitialize(commandLineArgs As System.Collections.ObjectModel.ReadOnlyCollection(Of String)) As Boolean
             ' 6500 ms, set before the base call, keeps the splash up at least 6.5 seconds.
             Me.MinimumSplashScreenDisplayTime = 6500
+            ' Under Mono a service call made on the UI thread waits on the WinForms synchronization
+            ' context and can hang until its timeout, so no form installs one.
+            System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
             Return MyBase.OnInitialize(commandLineArgs)
         End Function
 
