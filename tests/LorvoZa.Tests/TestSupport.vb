@@ -80,4 +80,25 @@ Public Module TestSupport
         engine.DownloadAndProcessingPending()
         Return engine
     End Function
+    ''' <summary>
+    ''' Shows the main window as the program does once the splash has found the settings and the
+    ''' data folder (call UseStub first): its Load reads the language, the exchange rate and the
+    ''' release, its Shown clears ModuleMain.Bootstrap.
+    ''' </summary>
+    Public Function OpenWorkArea() As LorvoZa.frmWorkArea
+        LorvoZa.ModuleMain.Bootstrap = New LorvoZa.AreaBootstrap.BootstrapEngine
+        Dim frm As New LorvoZa.frmWorkArea
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary> Opens the wallet in the main window through Wallet > Search and Open. </summary>
+    Public Sub OpenWallet(ByVal frm As LorvoZa.frmWorkArea, ByVal wallet As WalletEngine, ByVal accessKey As String)
+        frm.tsmmSearchAndOpen.PerformClick()
+        frm.savMain.swMain.txtWalletID.Text = wallet.Data.ID
+        frm.savMain.swMain.txtAccessKEY.Text = accessKey
+        frm.savMain.swMain.btnSearch.PerformClick()
+        Application.DoEvents()
+    End Sub
 End Module
