@@ -427,6 +427,7 @@ Partial Class frmWorkArea
         Me.Controls.Add(Me.wpMain)
         Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "frmWorkArea"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -25,7 +25,7 @@ Public Class WizardTests
     End Sub
 
     ''' <summary> Fills every page and presses Next up to Page6, which creates the wallet. </summary>
-    Private Shared Sub GoToCreation(ByVal w As frmWalletCreateNew, Optional ByVal rechargeCode As String = "", Optional ByVal unlockCode As String = "")
+    Friend Shared Sub GoToCreation(ByVal w As frmWalletCreateNew, Optional ByVal rechargeCode As String = "", Optional ByVal unlockCode As String = "")
         If w.pg1.Visible Then
             w.pg1.chkDontShowInFuture.Checked = True
             w.navMain.btnNext.PerformClick()

@@ -26,4 +26,88 @@ Public Class WorkAreaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ChangeDirectoryWorkSearchesTheChosenFolder()
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = TestSupport.CreateWallet("Access-1")
+        Dim chosen As String = LorvoZa.ModuleMain.DataPath
+        LorvoZa.ModuleMain.DataPath = IO.Path.GetTempPath()
+        Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            answerer.OnDialog = Sub(f)
+                                    Dim dialog As LorvoZa.frmChangePath = f
+                                    dialog.txtForceDataPath.Text = chosen
+                                    dialog.OK_Button.PerformClick()
+                                End Sub
+            frm.tsmmFileChangeDirectoryData.PerformClick()
+            Assert.Equal(chosen, LorvoZa.ModuleMain.DataPath)
+            TestSupport.OpenWallet(frm, wallet, "Access-1")
+            Assert.Equal(wallet.Data.ID, frm.tstbWallet.Text)
+            Assert.Empty(answerer.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CreateNewShowsTheWalletTheWizardCreated()
+        TestSupport.UseStub()
+        Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            answerer.OnDialog = Sub(f)
+                                    Dim wizard As LorvoZa.frmWalletCreateNew = f
+                                    WizardTests.GoToCreation(wizard)
+                                    wizard.navMain.btnFinish.PerformClick()
+                                End Sub
+            frm.tsmmWalletCreateNew.PerformClick()
+            Assert.False(frm.wpMain.Visible)
+            Assert.True(frm.savMain.Visible)
+            Assert.StartsWith("CHC", frm.tstbWallet.Text)
+            Assert.Equal(frm.tstbWallet.Text, frm.savMain.CurrentWallet.Data.ID)
+            Assert.True(frm.tsmmTransferCoin.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AcquireClusterCoinAndF5CreditTheOpenWallet()
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = TestSupport.CreateWallet("Access-1")
+        Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            TestSupport.OpenWallet(frm, wallet, "Access-1")
+            answerer.OnDialog = Sub(f)
+                                    Dim dialog As LorvoZa.frmAcquireClusterCoin = f
+                                    dialog.txtClusterCoinID.Text = "CC-0401-MENU"
+                                    dialog.txtClusterCoinPWD.Text = "wrong-key"
+                                    dialog.OK_Button.PerformClick()
+                                    dialog.txtClusterCoinPWD.Text = "menu-key-100"
+                                    dialog.OK_Button.PerformClick()
+                                End Sub
+            frm.tsmmAcquireClusterCoin.PerformClick()
+            Assert.Equal({"No match found. Cluster Coin or Private KEY wrong. Retry!", "Operation complete successfully"}, answerer.Messages)
+            Assert.Equal("100", frm.savMain.CurrentWallet.Data.BalanceAvailable)
+
+            ' A credit the view has not seen yet is shown by F5, pressed wherever the focus is.
+            Dim coin As LorvoZa.CHCServiceClusterCoin.ClusterCoinSoapClient = LorvoZa.ModuleMain.CacheServer.ConnectService("clustercoin", wallet.Data.ID, False)
+            Assert.True(coin.ClusterCoinToWallet(New LorvoZa.CHCServiceClusterCoin.AcquireClusterCoinToWalletData With {.ClusterCoinAddress = "CC-0404-MENU", .ClusterCoinKEY = "menu-key-400", .WalletAddress = wallet.Data.ID}).ResultOperation)
+            Dim focused As Control = frm.savMain.ShowMain.Controls.Cast(Of Control).First(Function(c) c.CanFocus)
+            focused.Focus()
+            Dim keyDown As Message = Message.Create(focused.Handle, &H100, New IntPtr(Keys.F5), IntPtr.Zero)
+            GetType(Control).GetMethod("ProcessKeyMessage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(focused, {keyDown})
+            Assert.Equal("500", frm.savMain.CurrentWallet.Data.BalanceAvailable)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InformationShowsTheProgramAndCloses()
+        TestSupport.UseStub()
+        Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            Dim shown As LorvoZa.frmAppInfo = Nothing
+            answerer.OnDialog = Sub(f)
+                                    shown = f
+                                    Assert.Equal("Information of LorvoZa", shown.Text)
+                                    Assert.Equal("Release 1.0.0.0", shown.LabelVersion.Text)
+                                    shown.OKButton.PerformClick()
+                                End Sub
+            frm.tsmmHelpInformation.PerformClick()
+            Assert.NotNull(shown)
+            Assert.True(shown.IsDisposed OrElse Not shown.Visible)
+        End Using
+    End Sub
+
 End Class
