@@ -865,6 +865,9 @@ Public Class frmWorkArea
 
         If blnChangeOK Then blnChangeOK = fnChangeLocalKeySingleFile(savMain.CurrentWallet.FileName, strOldKEY, strNewKEY)
 
+        ' The open wallet is saved from now on under the new key, without the prefix added above.
+        If blnChangeOK Then savMain.CurrentWallet.CryptoKEY = strNewKEY.Substring("YOUR_KEY_PREFIX-".Length)
+
         Return blnChangeOK
 
     End Function

@@ -30,6 +30,23 @@ Public Class WorkAreaKeyTests
         If backup Then Assert.True(copy.CurrentOperationList.Read() AndAlso copy.ArchiveOperationList.Read())
     End Sub
 
+    <Fact>
+    Public Sub OpenWalletKeepsTheNewPrivateKeyForItsNextRefresh()
+        Dim wallet As WalletEngine = NewWallet("Old-Access-1")
+        Using frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea(), d As New DialogAnswerer
+            TestSupport.OpenWallet(frm, wallet, "Old-Access-1")
+            d.OnDialog = Sub(f) FillNewKey(f, "Old-Access-1", "New-Access-1!")
+            frm.tsmmChangeAccessKey.PerformClick()
+            Dim coin As LorvoZa.CHCServiceClusterCoin.ClusterCoinSoapClient = LorvoZa.ModuleMain.CacheServer.ConnectService("clustercoin", wallet.Data.ID, False)
+            Assert.True(coin.ClusterCoinToWallet(New LorvoZa.CHCServiceClusterCoin.AcquireClusterCoinToWalletData With {.ClusterCoinAddress = "CC-0403-MENU", .ClusterCoinKEY = "menu-key-300", .WalletAddress = wallet.Data.ID}).ResultOperation)
+            frm.savMain.RefreshDataWallet()
+        End Using
+        Dim reread As New WalletEngine With {.FileName = wallet.FileName, .CryptoKEY = "New-Access-1!"}
+        Assert.True(reread.Read())
+        Assert.Equal("300", reread.Data.BalanceAvailable)
+        Assert.Equal("300", reread.CurrentOperationList.Data.Single().Amount)
+    End Sub
+
     <Theory>
     <InlineData(True)>
     <InlineData(False)>
@@ -60,23 +77,22 @@ Public Class WorkAreaKeyTests
     <Fact>
     Public Sub WrongOrMissingKeysAndWrongAnswerAreRefused()
         Dim wallet As WalletEngine = NewWallet("Access-1")
-        ' Each dialog refuses OK and stays open; the user then cancels it. The clicks run after the
-        ' answerer's tick, which must tick again to close the message boxes they raise.
+        ' Each dialog refuses OK and stays open; the user then cancels it.
         Assert.Equal({"Old password Wrong. Retry!", "All fields must be entered", "All fields must be entered", "The key is not respect complexity criteria (8 char/uppercase/lowercase/number/special char)"},
                      RunFromMenu(wallet, "Access-1", Function(w) w.tsmmChangeAccessKey,
-                                 Sub(f) f.BeginInvoke(Sub()
-                                                          FillNewKey(f, "Wrong-Access-1", "New-Access-1!")
-                                                          FillNewKey(f, "", "New-Access-1!")
-                                                          FillNewKey(f, "Access-1", "")
-                                                          FillNewKey(f, "Access-1", "weak")
-                                                          If f.Visible Then CType(f, LorvoZa.frmNewKEY).Cancel_Button.PerformClick()
-                                                      End Sub)))
+                                 Sub(f)
+                                     FillNewKey(f, "Wrong-Access-1", "New-Access-1!")
+                                     FillNewKey(f, "", "New-Access-1!")
+                                     FillNewKey(f, "Access-1", "")
+                                     FillNewKey(f, "Access-1", "weak")
+                                     If f.Visible Then CType(f, LorvoZa.frmNewKEY).Cancel_Button.PerformClick()
+                                 End Sub))
         Assert.Equal({"Wrong KEY. Retry!"},
                      RunFromMenu(wallet, "Access-1", Function(w) w.tsmmChangeConfirmKey,
-                                 Sub(f) f.BeginInvoke(Sub()
-                                                          FillNewKey(f, TestSupport.AdminKey, "New-Key-99!")
-                                                          If f.Visible Then CType(f, LorvoZa.frmNewKEY).Cancel_Button.PerformClick()
-                                                      End Sub)))
+                                 Sub(f)
+                                     FillNewKey(f, TestSupport.AdminKey, "New-Key-99!")
+                                     If f.Visible Then CType(f, LorvoZa.frmNewKEY).Cancel_Button.PerformClick()
+                                 End Sub))
         ' A wrong answer is refused by the network once the new key is sent, with no message.
         Assert.Empty(RunFromMenu(wallet, "Access-1", Function(w) w.tsmmMenuRecoveryAdminKEY,
             Sub(f)
