@@ -6,9 +6,6 @@ Public Class SearchAndView
     Public Event CloseProgress()
     Public ReadOnly Property CurrentWallet() As AreaEngines.WalletEngine
         Get
-            ' The search view's wallet wins; ShowMain's is returned only while the search view
-            ' holds none.
-            If IsNothing(swMain.CurrentWallet) = False Then Return swMain.CurrentWallet
             Return ShowMain.CurrentDataWallet
         End Get
     End Property

@@ -1,0 +1,170 @@
+Imports LorvoZa.AreaEngines
+
+''' <summary> The main window's wallet-file jobs (Check Integrity, Delete, Backup), run from its menus. </summary>
+Public Class WorkAreaWalletTests
+    Private Const Access As String = "work-access-1"
+
+    ''' <summary>
+    ''' A wallet with the files a long-used one has: its current operation list, its archive list and
+    ''' one archived page, named as RefreshWalletEngine names them.
+    ''' </summary>
+    Private Shared Function WalletWithLists() As WalletEngine
+        Dim wallet As WalletEngine = TestSupport.CreateWallet(Access)
+        Dim page As New OperationEngine With {.CryptoKEY = Access}
+        page.CreateFileName()
+        page.Data.Add(New OperationEngine.SingleOperation.Operation With {.Date = #1/1/2026#, .Amount = "5", .BalanceAvailableAfter = "0"})
+        Assert.True(page.Save())
+        wallet.ArchiveOperationList.AddNewFile().FileName = page.FileName
+        wallet.ArchiveOperationList.CreateFileName()
+        wallet.Data.FileName_RegistryList = wallet.ArchiveOperationList.FileName
+        wallet.CurrentOperationList.CreateFileName()
+        wallet.Data.FileName_CurrentRegistry = wallet.CurrentOperationList.FileName
+        Assert.True(wallet.Save())
+        Assert.Equal(4, IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath).Length)
+        Return wallet
+    End Function
+
+    Private Shared Function Account(wallet As WalletEngine) As LorvoZa.CHCServiceAccount.AccountSoapClient
+        Return LorvoZa.ModuleMain.CacheServer.ConnectService("account", wallet.Data.ID, False)
+    End Function
+
+    ''' <summary> Fills frmChangePath, opened for a backup, with the folder and clicks OK. </summary>
+    Private Shared Sub ChooseFolder(f As Form, folder As String)
+        Dim chooser As LorvoZa.frmChangePath = TryCast(f, LorvoZa.frmChangePath)
+        If chooser Is Nothing Then Exit Sub
+        chooser.txtForceDataPath.Text = folder
+        chooser.OK_Button.PerformClick()
+    End Sub
+
+    ''' <summary> Goes through the create-wallet wizard's pages as a user does, without recovery or recharge. </summary>
+    Private Shared Sub CreateInWizard(w As LorvoZa.frmWalletCreateNew)
+        w.navMain.btnNext.PerformClick()
+        w.pg2.txtName.Text = "Created wallet"
+        w.navMain.btnNext.PerformClick()
+        w.pg3.txtAccessKey.Text = "Created-Key-1" : w.pg3.txtRepeatAccessKey.Text = "Created-Key-1"
+        w.navMain.btnNext.PerformClick()
+        w.pg4.txtCommitKey.Text = TestSupport.DisposeKey : w.pg4.txtRepeatCommitKey.Text = TestSupport.DisposeKey
+        w.navMain.btnNext.PerformClick()
+        w.pg5.txtCommitKey.Text = TestSupport.AdminKey : w.pg5.txtRepeatCommitKey.Text = TestSupport.AdminKey
+        w.navMain.btnNext.PerformClick()
+        w.navMain.btnNext.PerformClick()
+        w.navMain.btnNext.PerformClick()
+        w.navMain.btnFinish.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub CheckIntegrityTellsCorrectTamperedAndMissing()
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = TestSupport.CreateWallet(Access, "CC-0402-MENU", "menu-key-200")
+        Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            ' Opening refreshes the wallet, which takes the recharge's 200.
+            TestSupport.OpenWallet(frm, wallet, Access)
+            Assert.Equal("200", frm.savMain.CurrentWallet.Data.BalanceAvailable)
+            frm.tsmmCheckIntegrity.PerformClick()
+
+            frm.savMain.ShowMain.btnClose.PerformClick()
+            frm.savMain.CurrentWallet.Data.BalanceAvailable = "250"
+            Assert.True(frm.savMain.CurrentWallet.Save())
+            TestSupport.OpenWallet(frm, wallet, Access)
+            frm.tsmmCheckIntegrity.PerformClick()
+
+            Dim removal As New LorvoZa.CHCServiceAccount.RequestDeleteWallet With {.AdministrationKEY = TestSupport.AdminKey, .ConsolidateKEY = TestSupport.DisposeKey, .SecureKEY = wallet.Data.SecureToken, .WalletAddress = wallet.Data.ID}
+            Assert.True(Account(wallet).RemoveWalet(removal))
+            frm.tsmmCheckIntegrity.PerformClick()
+            Assert.Equal({"The wallet is correct", "The wallet isn't good", "Missing Wallet"}, answerer.Messages)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub DeleteAsksTheKeysRemovesTheFilesAndDefinitiveTheNetworkWallet(definitive As Boolean)
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = WalletWithLists()
+        Dim asked As New List(Of Boolean)
+        Using answerer As New DialogAnswerer(DialogResult.No), frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            answerer.OnDialog = Sub(f)
+                                    Dim request As LorvoZa.frmRequestKEY = TryCast(f, LorvoZa.frmRequestKEY)
+                                    If request Is Nothing Then Exit Sub
+                                    asked.Add(request.AdminMode)
+                                    request.txtDisposeKEY.Text = If(request.AdminMode, TestSupport.AdminKey, TestSupport.DisposeKey)
+                                    request.OK_Button.PerformClick()
+                                End Sub
+            TestSupport.OpenWallet(frm, wallet, Access)
+            If definitive Then frm.tsmmDeleteDefinitive.PerformClick() Else frm.tsmmDeleteOnlyLocal.PerformClick()
+            Assert.Equal(If(definitive, {False, True}, {False}), asked)
+            Assert.EndsWith("Cancel the operation?", answerer.Messages.First)
+            Assert.Equal({"Local Wallet Data removed"}, answerer.Messages.Skip(1))
+            Assert.Empty(IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath))
+            Assert.False(frm.tsmmMenuDelete.Enabled)
+            Assert.NotEqual(definitive, Account(wallet).Exist(wallet.Data.ID, "YOUR_AUTHORIZATION_CODE"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BackupCopiesTheFilesToTheFolderChosen()
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = WalletWithLists()
+        Dim folder As String = IO.Path.Combine(LorvoZa.ModuleMain.DataPath, "Chosen")
+        Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            answerer.OnDialog = Sub(f) ChooseFolder(f, folder)
+            TestSupport.OpenWallet(frm, wallet, Access)
+            frm.tsmmMenuBackup.PerformClick()
+            Assert.Equal({"Backup completed successfully"}, answerer.Messages)
+            Assert.Equal(4, IO.Directory.GetFiles(folder).Length)
+            For Each file As String In IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath)
+                Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(IO.Path.Combine(folder, IO.Path.GetFileName(file))))
+            Next
+        End Using
+    End Sub
+
+    ''' <summary> The wallet Create New shows is the one the jobs act on, even after another was opened. </summary>
+    <Fact>
+    Public Sub BackupAfterCreateNewCopiesTheWalletCreatedNotTheOneOpenedBefore()
+        TestSupport.UseStub()
+        Dim opened As WalletEngine = TestSupport.CreateWallet(Access)
+        Dim folder As String = IO.Path.Combine(LorvoZa.ModuleMain.DataPath, "Chosen")
+        Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            answerer.OnDialog = Sub(f)
+                                    Dim wizard As LorvoZa.frmWalletCreateNew = TryCast(f, LorvoZa.frmWalletCreateNew)
+                                    If wizard IsNot Nothing Then wizard.BeginInvoke(New MethodInvoker(Sub() CreateInWizard(wizard)))
+                                    ChooseFolder(f, folder)
+                                End Sub
+            TestSupport.OpenWallet(frm, opened, Access)
+            frm.tsmmWalletCreateNew.PerformClick()
+            Dim created As String = frm.tstbWallet.Text
+            Assert.NotEqual(opened.Data.ID, created)
+            frm.tsmmMenuBackup.PerformClick()
+            Assert.Equal({"Wallet create successfully", "Backup completed successfully"}, answerer.Messages)
+            Assert.Equal({created.GetHashCode().ToString}, IO.Directory.GetFiles(folder).Select(Function(file) IO.Path.GetFileName(file)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WrongOrEmptyKeysAreRefusedAndNothingIsRemoved()
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = WalletWithLists()
+        Using answerer As New DialogAnswerer(DialogResult.No), frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            answerer.OnDialog = Sub(f)
+                                    Dim request As LorvoZa.frmRequestKEY = TryCast(f, LorvoZa.frmRequestKEY)
+                                    If request Is Nothing Then Exit Sub
+                                    ' Run after the answerer's tick, so that it can answer the message boxes the clicks raise.
+                                    request.BeginInvoke(New MethodInvoker(
+                                        Sub()
+                                            ' The dispose key is refused where the admin key is asked.
+                                            For Each key As String In If(request.AdminMode, {TestSupport.DisposeKey}, {"Wrong-Key", "", TestSupport.DisposeKey})
+                                                request.txtDisposeKEY.Text = key
+                                                request.OK_Button.PerformClick()
+                                            Next
+                                            If request.AdminMode Then request.Cancel_Button.PerformClick()
+                                        End Sub))
+                                End Sub
+            TestSupport.OpenWallet(frm, wallet, Access)
+            frm.tsmmDeleteDefinitive.PerformClick()
+            Assert.Equal({"Wrong KEY", "Insert a request Key", "Wrong KEY"}, answerer.Messages.Skip(1))
+            Assert.Equal(4, IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath).Length)
+            Assert.True(frm.tsmmMenuDelete.Enabled)
+            Assert.True(Account(wallet).Exist(wallet.Data.ID, "YOUR_AUTHORIZATION_CODE"))
+        End Using
+    End Sub
+End Class
