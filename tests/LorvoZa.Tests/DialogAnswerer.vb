@@ -51,7 +51,7 @@ Public Class DialogAnswerer
             If m_Failure Is Nothing Then m_Failure = ex
         End Try
         ' A dialog OnDialog left open is cancelled, so a failing job does not hang the run.
-        If f.Visible Then f.DialogResult = DialogResult.Cancel
+        If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
     End Sub
 
     ''' <summary>

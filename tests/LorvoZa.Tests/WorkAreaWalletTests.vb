@@ -36,22 +36,6 @@ Public Class WorkAreaWalletTests
         chooser.OK_Button.PerformClick()
     End Sub
 
-    ''' <summary> Goes through the create-wallet wizard's pages as a user does, without recovery or recharge. </summary>
-    Private Shared Sub CreateInWizard(w As LorvoZa.frmWalletCreateNew)
-        w.navMain.btnNext.PerformClick()
-        w.pg2.txtName.Text = "Created wallet"
-        w.navMain.btnNext.PerformClick()
-        w.pg3.txtAccessKey.Text = "Created-Key-1" : w.pg3.txtRepeatAccessKey.Text = "Created-Key-1"
-        w.navMain.btnNext.PerformClick()
-        w.pg4.txtCommitKey.Text = TestSupport.DisposeKey : w.pg4.txtRepeatCommitKey.Text = TestSupport.DisposeKey
-        w.navMain.btnNext.PerformClick()
-        w.pg5.txtCommitKey.Text = TestSupport.AdminKey : w.pg5.txtRepeatCommitKey.Text = TestSupport.AdminKey
-        w.navMain.btnNext.PerformClick()
-        w.navMain.btnNext.PerformClick()
-        w.navMain.btnNext.PerformClick()
-        w.navMain.btnFinish.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub CheckIntegrityTellsCorrectTamperedAndMissing()
         TestSupport.UseStub()
@@ -127,7 +111,10 @@ Public Class WorkAreaWalletTests
         Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
             answerer.OnDialog = Sub(f)
                                     Dim wizard As LorvoZa.frmWalletCreateNew = TryCast(f, LorvoZa.frmWalletCreateNew)
-                                    If wizard IsNot Nothing Then wizard.BeginInvoke(New MethodInvoker(Sub() CreateInWizard(wizard)))
+                                    If wizard IsNot Nothing Then
+                                        WizardTests.GoToCreation(wizard)
+                                        wizard.navMain.btnFinish.PerformClick()
+                                    End If
                                     ChooseFolder(f, folder)
                                 End Sub
             TestSupport.OpenWallet(frm, opened, Access)
@@ -148,16 +135,12 @@ Public Class WorkAreaWalletTests
             answerer.OnDialog = Sub(f)
                                     Dim request As LorvoZa.frmRequestKEY = TryCast(f, LorvoZa.frmRequestKEY)
                                     If request Is Nothing Then Exit Sub
-                                    ' Run after the answerer's tick, so that it can answer the message boxes the clicks raise.
-                                    request.BeginInvoke(New MethodInvoker(
-                                        Sub()
-                                            ' The dispose key is refused where the admin key is asked.
-                                            For Each key As String In If(request.AdminMode, {TestSupport.DisposeKey}, {"Wrong-Key", "", TestSupport.DisposeKey})
-                                                request.txtDisposeKEY.Text = key
-                                                request.OK_Button.PerformClick()
-                                            Next
-                                            If request.AdminMode Then request.Cancel_Button.PerformClick()
-                                        End Sub))
+                                    ' The dispose key is refused where the admin key is asked.
+                                    For Each key As String In If(request.AdminMode, {TestSupport.DisposeKey}, {"Wrong-Key", "", TestSupport.DisposeKey})
+                                        request.txtDisposeKEY.Text = key
+                                        request.OK_Button.PerformClick()
+                                    Next
+                                    If request.AdminMode Then request.Cancel_Button.PerformClick()
                                 End Sub
             TestSupport.OpenWallet(frm, wallet, Access)
             frm.tsmmDeleteDefinitive.PerformClick()
