@@ -41,34 +41,27 @@ Namespace AreaEngines
             Public UnlockCode As String = ""
         End Class
 
+        ''' <summary> The lists are read when their names are set; one that does not read keeps what it held. </summary>
         Public Overrides Function Read() As Boolean
             If Not MyBase.Read() Then Return False
-            If Data.FileName_RegistryList.Length > 0 Then
-                ArchiveOperationList.FileName = UniformatePath(FileName, Data.FileName_RegistryList)
-                ArchiveOperationList.CryptoKEY = CryptoKEY
-                ArchiveOperationList.Read()
-            End If
-            If Data.FileName_CurrentRegistry.Length > 0 Then
-                CurrentOperationList.FileName = UniformatePath(FileName, Data.FileName_CurrentRegistry)
-                CurrentOperationList.CryptoKEY = CryptoKEY
-                CurrentOperationList.Read()
-            End If
+            fnListFile(ArchiveOperationList, Data.FileName_RegistryList, False)
+            fnListFile(CurrentOperationList, Data.FileName_CurrentRegistry, False)
             Return True
         End Function
 
         Public Overrides Function Save() As Boolean
-            If Not MyBase.Save() Then Return False
-            If Data.FileName_RegistryList.Length > 0 Then
-                ArchiveOperationList.FileName = UniformatePath(FileName, Data.FileName_RegistryList)
-                ArchiveOperationList.CryptoKEY = CryptoKEY
-                If Not ArchiveOperationList.Save() Then Return False
-            End If
-            If Data.FileName_CurrentRegistry.Length > 0 Then
-                CurrentOperationList.FileName = UniformatePath(FileName, Data.FileName_CurrentRegistry)
-                CurrentOperationList.CryptoKEY = CryptoKEY
-                If Not CurrentOperationList.Save() Then Return False
-            End If
-            Return True
+            Return MyBase.Save() AndAlso fnListFile(ArchiveOperationList, Data.FileName_RegistryList, True) AndAlso fnListFile(CurrentOperationList, Data.FileName_CurrentRegistry, True)
+        End Function
+
+        ''' <summary>
+        ''' Reads or saves one operation list at its name beside the wallet file, under the wallet's key;
+        ''' a list with no name yet has no file and counts as done.
+        ''' </summary>
+        Private Function fnListFile(Of T As New)(ByVal List As AreaBase.BaseEncryption(Of T), ByVal strName As String, ByVal blnSave As Boolean) As Boolean
+            If strName.Length = 0 Then Return True
+            List.FileName = UniformatePath(FileName, strName)
+            List.CryptoKEY = CryptoKEY
+            Return If(blnSave, List.Save(), List.Read())
         End Function
     End Class
 End Namespace
