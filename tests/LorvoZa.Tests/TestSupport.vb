@@ -72,6 +72,26 @@ Public Module TestSupport
         Return wallet
     End Function
 
+    ''' <summary>
+    ''' A wallet with the files a long-used one has: its current operation list, its archive list and
+    ''' one archived page, named as RefreshWalletEngine names them.
+    ''' </summary>
+    Public Function CreateWalletWithLists(ByVal accessKey As String) As WalletEngine
+        Dim wallet As WalletEngine = CreateWallet(accessKey)
+        Dim page As New OperationEngine With {.CryptoKEY = accessKey}
+        page.CreateFileName()
+        page.Data.Add(New OperationEngine.SingleOperation.Operation With {.Date = #1/1/2026#, .Amount = "5", .BalanceAvailableAfter = "0"})
+        Assert.True(page.Save())
+        wallet.ArchiveOperationList.AddNewFile().FileName = page.FileName
+        wallet.ArchiveOperationList.CreateFileName()
+        wallet.Data.FileName_RegistryList = wallet.ArchiveOperationList.FileName
+        wallet.CurrentOperationList.CreateFileName()
+        wallet.Data.FileName_CurrentRegistry = wallet.CurrentOperationList.FileName
+        Assert.True(wallet.Save())
+        Assert.Equal(4, IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath).Length)
+        Return wallet
+    End Function
+
     ''' <summary> Downloads and applies the wallet's pending operations, as the wallet view does. </summary>
     Public Function Refresh(ByVal wallet As WalletEngine) As RefreshWalletEngine
         Dim engine As New RefreshWalletEngine

@@ -7,12 +7,9 @@ Public Class WorkAreaKeyTests
     <InlineData(False)>
     <InlineData(True)>
     Public Sub PrivateKeyChangeReencryptsTheFiles(backup As Boolean)
-        Dim wallet As WalletEngine = NewWallet("Old-Access-1")
-        ' Its two operation lists and one archived page, as a wallet that has had operations.
-        wallet.Data.FileName_RegistryList = "archive-list" : wallet.Data.FileName_CurrentRegistry = "current-list"
-        wallet.ArchiveOperationList.AddNewFile().FileName = "page-1"
-        Dim page As New OperationEngine With {.FileName = UniformatePath(wallet.FileName, "page-1"), .CryptoKEY = "Old-Access-1"}
-        Assert.True(page.Save() AndAlso wallet.Save())
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = TestSupport.CreateWalletWithLists("Old-Access-1")
+        Dim page As New OperationEngine With {.FileName = wallet.ArchiveOperationList.Data.Single().FileName, .CryptoKEY = "Old-Access-1"}
         Assert.Equal({"Operation complete successfully"}, RunFromMenu(wallet, "Old-Access-1", Function(w) w.tsmmChangeAccessKey, Sub(f) FillNewKey(f, "Old-Access-1", "New-Access-1!", backup)))
 
         Dim reread As New WalletEngine With {.FileName = wallet.FileName, .CryptoKEY = "Old-Access-1"}

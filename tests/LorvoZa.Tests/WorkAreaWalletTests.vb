@@ -4,26 +4,6 @@ Imports LorvoZa.AreaEngines
 Public Class WorkAreaWalletTests
     Private Const Access As String = "work-access-1"
 
-    ''' <summary>
-    ''' A wallet with the files a long-used one has: its current operation list, its archive list and
-    ''' one archived page, named as RefreshWalletEngine names them.
-    ''' </summary>
-    Private Shared Function WalletWithLists() As WalletEngine
-        Dim wallet As WalletEngine = TestSupport.CreateWallet(Access)
-        Dim page As New OperationEngine With {.CryptoKEY = Access}
-        page.CreateFileName()
-        page.Data.Add(New OperationEngine.SingleOperation.Operation With {.Date = #1/1/2026#, .Amount = "5", .BalanceAvailableAfter = "0"})
-        Assert.True(page.Save())
-        wallet.ArchiveOperationList.AddNewFile().FileName = page.FileName
-        wallet.ArchiveOperationList.CreateFileName()
-        wallet.Data.FileName_RegistryList = wallet.ArchiveOperationList.FileName
-        wallet.CurrentOperationList.CreateFileName()
-        wallet.Data.FileName_CurrentRegistry = wallet.CurrentOperationList.FileName
-        Assert.True(wallet.Save())
-        Assert.Equal(4, IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath).Length)
-        Return wallet
-    End Function
-
     Private Shared Function Account(wallet As WalletEngine) As LorvoZa.CHCServiceAccount.AccountSoapClient
         Return LorvoZa.ModuleMain.CacheServer.ConnectService("account", wallet.Data.ID, False)
     End Function
@@ -64,7 +44,7 @@ Public Class WorkAreaWalletTests
     <InlineData(True)>
     Public Sub DeleteAsksTheKeysRemovesTheFilesAndDefinitiveTheNetworkWallet(definitive As Boolean)
         TestSupport.UseStub()
-        Dim wallet As WalletEngine = WalletWithLists()
+        Dim wallet As WalletEngine = TestSupport.CreateWalletWithLists(Access)
         Dim asked As New List(Of Boolean)
         Using answerer As New DialogAnswerer(DialogResult.No), frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
             answerer.OnDialog = Sub(f)
@@ -88,7 +68,7 @@ Public Class WorkAreaWalletTests
     <Fact>
     Public Sub BackupCopiesTheFilesToTheFolderChosen()
         TestSupport.UseStub()
-        Dim wallet As WalletEngine = WalletWithLists()
+        Dim wallet As WalletEngine = TestSupport.CreateWalletWithLists(Access)
         Dim folder As String = IO.Path.Combine(LorvoZa.ModuleMain.DataPath, "Chosen")
         Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
             answerer.OnDialog = Sub(f) ChooseFolder(f, folder)
@@ -130,7 +110,7 @@ Public Class WorkAreaWalletTests
     <Fact>
     Public Sub WrongOrEmptyKeysAreRefusedAndNothingIsRemoved()
         TestSupport.UseStub()
-        Dim wallet As WalletEngine = WalletWithLists()
+        Dim wallet As WalletEngine = TestSupport.CreateWalletWithLists(Access)
         Using answerer As New DialogAnswerer(DialogResult.No), frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
             answerer.OnDialog = Sub(f)
                                     Dim request As LorvoZa.frmRequestKEY = TryCast(f, LorvoZa.frmRequestKEY)
