@@ -442,13 +442,29 @@ Public Class Page6
     End Sub
     Private Sub sbPrintButton(sender As Object, e As EventArgs)
         ' pDialogMain and the preview share pdMain, so the printer picked here is the one used.
+        ' Mono leaves the preview's controller on the document, which would print into the preview.
+        If pdMain.PrintController.IsPreview Then pdMain.PrintController = New Printing.StandardPrintController
         If pDialogMain.ShowDialog = Windows.Forms.DialogResult.OK Then ppdMain.PrintPreviewControl.Document.Print()
     End Sub
 
+    ''' <summary>
+    ''' Mono's preview dialog has a ToolBar whose button 0 is its Print, which prints nothing there.
+    ''' </summary>
+    Private Sub sbMonoToolBarClick(sender As Object, e As ToolBarButtonClickEventArgs)
+        If e.Button Is CType(sender, ToolBar).Buttons(0) Then sbPrintButton(sender, e)
+    End Sub
+
     Private Sub ppdMain_Shown(sender As Object, e As EventArgs) Handles ppdMain.Shown
-        ' Relies on the internal name of the preview dialog's toolbar; item 0 is its standard
-        ' Print button.
+        ' Relies on the internal name of the .NET Framework preview dialog's toolbar; item 0 is its
+        ' standard Print button.
         Dim tlsCustomURL As ToolStrip = ppdMain.Controls("toolStrip1")
+        If IsNothing(tlsCustomURL) Then
+            Dim tlbMono As ToolBar = ppdMain.Controls.OfType(Of ToolBar)().First()
+            ' The dialog is shown again on each click of Print private Wallet: one handler only.
+            RemoveHandler tlbMono.ButtonClick, AddressOf sbMonoToolBarClick
+            AddHandler tlbMono.ButtonClick, AddressOf sbMonoToolBarClick
+            Return
+        End If
         tlsCustomURL.Items(0).Visible = False
 
         Dim tlbURL As ToolStripItem

@@ -162,7 +162,7 @@ Public Class WizardTests
                 GoToCreation(w)
             End Using
             Assert.True(w.pg6.btnPrintWallet.Enabled)
-            ' No printer is installed, so the page is drawn on a bitmap through pdMain's PrintPage.
+            ' The page is drawn on a bitmap through pdMain's PrintPage, so what it holds can be read.
             Using page As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(page)
                 g.Clear(Color.White)
                 Dim e As New Printing.PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
@@ -171,6 +171,48 @@ Public Class WizardTests
                 Assert.True(HasInk(page, New Rectangle(20, 20, 130, 130)))
                 Assert.True(HasInk(page, New Rectangle(50, 630, 400, 90)))
             End Using
+        Finally
+            w.PrepareToDestroy()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Needs the default printer .ci/run sets up (README, Stand-ins): cups-pdf, writing each job into ~/PDF.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintPrivateWalletPreviewsThenPrintsThroughThePrinterDialog()
+        Dim pdfFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
+        Dim before As Integer = If(IO.Directory.Exists(pdfFolder), IO.Directory.GetFiles(pdfFolder, "*.pdf").Length, 0)
+        Dim w As frmWalletCreateNew = OpenWizard(True)
+        Try
+            Using d As New DialogAnswerer()
+                GoToCreation(w)
+            End Using
+            Dim shown As New List(Of String)
+            Using d As New DialogAnswerer()
+                d.OnDialog = Sub(f)
+                                 shown.Add(f.GetType().Name)
+                                 If TypeOf f Is PrintPreviewDialog Then
+                                     ' The toolbar's Print, as a click on it raises it.
+                                     Dim bar As ToolBar = f.Controls.OfType(Of ToolBar)().First()
+                                     GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                                     f.Close()
+                                 Else
+                                     CType(f.AcceptButton, Button).PerformClick()
+                                 End If
+                             End Sub
+                w.pg6.btnPrintWallet.PerformClick()
+                Assert.Empty(d.Messages)
+            End Using
+            Assert.Equal(2, shown.Count)
+            Assert.Equal("PrintPreviewDialog", shown(0))
+            Assert.True(w.Visible)
+            Dim waited As Integer = 0
+            While (Not IO.Directory.Exists(pdfFolder) OrElse IO.Directory.GetFiles(pdfFolder, "*.pdf").Length = before) AndAlso waited < 100
+                Threading.Thread.Sleep(100)
+                waited += 1
+            End While
+            Assert.Equal(before + 1, IO.Directory.GetFiles(pdfFolder, "*.pdf").Length)
         Finally
             w.PrepareToDestroy()
         End Try
