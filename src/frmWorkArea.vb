@@ -1109,7 +1109,8 @@ Public Class frmWorkArea
         Try
 
             Dim url As String = "https://www.wallet-project.example/"
-            Process.Start(url)
+            ' Mono's Process.Start(url) never runs xdg-open, so the URL is handed to it.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", url) Else Process.Start(url)
 
         Catch ex As Exception
 
@@ -1164,7 +1165,7 @@ Public Class frmWorkArea
         Try
 
             Dim url As String = "https://www.facebook.com/walletproject.page/"
-            Process.Start(url)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", url) Else Process.Start(url)
 
         Catch ex As Exception
 
@@ -1176,7 +1177,7 @@ Public Class frmWorkArea
         Try
 
             Dim url As String = "https://www.facebook.com/groups/walletproject.community/"
-            Process.Start(url)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", url) Else Process.Start(url)
 
         Catch ex As Exception
 

@@ -110,4 +110,41 @@ Public Class WorkAreaTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The Help links and the data-path label hand their URL or folder on to xdg-open and
+    ''' explorer.exe, found on PATH: here two scripts that record what they are given.
+    ''' </summary>
+    <Fact>
+    Public Sub HelpLinksAndDataPathAreHandedOnToOtherPrograms()
+        TestSupport.UseStub()
+        Dim bin As String = IO.Path.Combine(LorvoZa.ModuleMain.DataPath, "bin")
+        Dim record As String = IO.Path.Combine(LorvoZa.ModuleMain.DataPath, "handed.txt")
+        IO.Directory.CreateDirectory(bin)
+        For Each name As String In {"xdg-open", "explorer.exe"}
+            IO.File.WriteAllText(IO.Path.Combine(bin, name), "#!/bin/sh" & vbLf & "echo ""$(basename ""$0"") $1"" >> '" & record & "'" & vbLf)
+            Process.Start("chmod", "+x " & IO.Path.Combine(bin, name)).WaitForExit()
+        Next
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & IO.Path.PathSeparator & path)
+        Try
+            Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+                frm.tsmmHelpWebSite.PerformClick()
+                frm.tsmmHelpFacebookOfficalPage.PerformClick()
+                frm.tsmmHelpFacebookCommunity.PerformClick()
+                frm.tsslDataPath.PerformClick()
+                For i As Integer = 1 To 100
+                    If IO.File.Exists(record) AndAlso IO.File.ReadAllLines(record).Length = 4 Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.True(frm.Visible)
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+        Assert.Equal({"explorer.exe " & LorvoZa.ModuleMain.DataPath,
+                      "xdg-open https://www.facebook.com/groups/walletproject.community/",
+                      "xdg-open https://www.facebook.com/walletproject.page/",
+                      "xdg-open https://www.wallet-project.example/"}, IO.File.ReadAllLines(record).OrderBy(Function(l) l))
+    End Sub
+
 End Class
