@@ -300,7 +300,7 @@ Public Module ModuleMain
                     End If
                     ChangeCurrency.CurrencyContro = strUseCurrency.ToUpper
                     ChangeCurrency.IsSubject = False
-                    objChangeToUse = fnGetCurrentCurrencyChange(strUseCurrency)
+                    objChangeToUse = fnGetCurrentCurrencyChange(strUseCurrency, blnProblemCommunicationNetwork)
                 Case Else
                     If ChangeCurrency.CurrencyContro.CompareTo(strControCurrency.ToUpper) = 0 And ChangeCurrency.IsSubject = True Then
                         Return True

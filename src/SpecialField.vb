@@ -129,6 +129,13 @@ Public Class SpecialField
         txtValue.Select(m_str_Prefix.Length, txtValue.TextLength - m_str_Prefix.Length)
     End Sub
 
+    ''' <summary>
+    ''' A click in front of the amount would leave the caret where typing is refused.
+    ''' </summary>
+    Private Sub txtValue_MouseUp(sender As Object, e As MouseEventArgs) Handles txtValue.MouseUp
+        If txtValue.SelectionStart < m_str_Prefix.Length Then txtValue_Enter(sender, e)
+    End Sub
+
     Private Sub txtValue_Leave(sender As Object, e As EventArgs) Handles txtValue.Leave
         RefreshMask()
     End Sub

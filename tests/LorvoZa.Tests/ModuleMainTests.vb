@@ -21,6 +21,10 @@ Public Class ModuleMainTests
         Assert.False(RefreshChangeSetting("", "", blnProblem))
         Assert.True(blnProblem)
         Assert.Equal("", ChangeCurrency.CurrencyContro)
+        ' A main currency of EUR takes its own rate and reports the problem the same way.
+        blnProblem = False
+        Assert.False(RefreshChangeSetting("EUR", "", blnProblem))
+        Assert.True(blnProblem)
     End Sub
 
     <Fact>

@@ -53,7 +53,8 @@ Public Class TransferAndConvertTests
         Using f As frmTransferFund = OpenTransfer("CC-0102-TRANSFER", "transfer-key-200"), d As New DialogAnswerer()
             Dim receiver As WalletEngine = TestSupport.CreateWallet("Access-2")
             f.txtWalletTo.Text = receiver.Data.ID
-            f.sfAmount.txtValue.Text = "§ 70"
+            ClickInFrontAndType(f.sfAmount.txtValue, "70")
+            Assert.Equal("§ 70", f.sfAmount.RAWValue)
             Assert.Equal("§ 130", f.lblBalanceAfterValue.Text)
             f.txtDisposeKEY.Text = TestSupport.DisposeKey
             f.OK_Button.PerformClick()
@@ -81,5 +82,21 @@ Public Class TransferAndConvertTests
         f.Show()
         Return f
     End Function
+
+    ''' <summary>
+    ''' A click at the left edge of the field, in front of the currency symbol, then the keys typed.
+    ''' </summary>
+    Private Shared Sub ClickInFrontAndType(field As TextBox, keys As String)
+        field.Focus()
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim click As New MouseEventArgs(MouseButtons.Left, 1, 1, field.Height \ 2, 0)
+        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(field, {click})
+        GetType(Control).GetMethod("OnClick", flags).Invoke(field, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnMouseUp", flags).Invoke(field, {click})
+        For Each c As Char In keys
+            Dim m As Message = Message.Create(field.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            GetType(TextBox).GetMethod("WndProc", flags).Invoke(field, {m})
+        Next
+    End Sub
 
 End Class
