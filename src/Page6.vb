@@ -442,9 +442,12 @@ Public Class Page6
     End Sub
     Private Sub sbPrintButton(sender As Object, e As EventArgs)
         ' pDialogMain and the preview share pdMain, so the printer picked here is the one used.
-        ' Mono leaves the preview's controller on the document, which would print into the preview.
+        ' Mono leaves the preview's controller on the document, which would print into the preview,
+        ' and previews through the document's controller, so the document gets it back after printing.
+        Dim clsPreviewController As Printing.PrintController = pdMain.PrintController
         If pdMain.PrintController.IsPreview Then pdMain.PrintController = New Printing.StandardPrintController
         If pDialogMain.ShowDialog = Windows.Forms.DialogResult.OK Then ppdMain.PrintPreviewControl.Document.Print()
+        pdMain.PrintController = clsPreviewController
     End Sub
 
     ''' <summary>

@@ -193,19 +193,24 @@ Public Class WizardTests
                 d.OnDialog = Sub(f)
                                  shown.Add(f.GetType().Name)
                                  If TypeOf f Is PrintPreviewDialog Then
-                                     ' The toolbar's Print, as a click on it raises it.
+                                     ' The sheet is drawn first, as a user sees it before pressing Print.
+                                     CType(f, PrintPreviewDialog).PrintPreviewControl.Refresh()
+                                     ' The toolbar's Print, as a click on it raises it; the second preview is only closed.
                                      Dim bar As ToolBar = f.Controls.OfType(Of ToolBar)().First()
-                                     GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                                     If shown.Count = 1 Then GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
                                      f.Close()
                                  Else
                                      CType(f.AcceptButton, Button).PerformClick()
                                  End If
                              End Sub
                 w.pg6.btnPrintWallet.PerformClick()
+                ' Shown again after a print, the preview draws the sheet and prints nothing.
+                w.pg6.btnPrintWallet.PerformClick()
                 Assert.Empty(d.Messages)
             End Using
-            Assert.Equal(2, shown.Count)
+            Assert.Equal(3, shown.Count)
             Assert.Equal("PrintPreviewDialog", shown(0))
+            Assert.Equal("PrintPreviewDialog", shown(2))
             Assert.True(w.Visible)
             Dim waited As Integer = 0
             While (Not IO.Directory.Exists(pdfFolder) OrElse IO.Directory.GetFiles(pdfFolder, "*.pdf").Length = before) AndAlso waited < 100
