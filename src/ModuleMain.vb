@@ -204,11 +204,12 @@ Public Module ModuleMain
     ''' </summary>
     Public Function ShowCurrencyValue(ByVal Value As String, Optional blnMainCurrency As Boolean = False, Optional SymbolLeft As TriState = TriState.False, Optional ByVal blnOnlyFormat As Boolean = False, Optional ByVal strForceSymbol As String = "") As String
         Dim strSymbolTemp As String = "§"
-        Dim decValueTemp As Decimal = CType(Value, Decimal)
+        Dim decValueTemp As Decimal
         Dim intCifrae As Integer
         Dim strTemp As String = ""
 
         Try
+            decValueTemp = CType(Value, Decimal)
             If Not blnMainCurrency = ChangeCurrency.IsSubject Then
                 'Procedo ad una conversione
                 If strForceSymbol.Length > 0 Then

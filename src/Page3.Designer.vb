@@ -69,7 +69,7 @@ Partial Class Page3
         'txtAccessKey
         '
         Me.txtAccessKey.Location = New System.Drawing.Point(30, 121)
-        Me.txtAccessKey.Multiline = True
+        Me.txtAccessKey.Multiline = False
         Me.txtAccessKey.Name = "txtAccessKey"
         Me.txtAccessKey.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtAccessKey.Size = New System.Drawing.Size(440, 83)
@@ -89,7 +89,7 @@ Partial Class Page3
         'txtRepeatAccessKey
         '
         Me.txtRepeatAccessKey.Location = New System.Drawing.Point(30, 228)
-        Me.txtRepeatAccessKey.Multiline = True
+        Me.txtRepeatAccessKey.Multiline = False
         Me.txtRepeatAccessKey.Name = "txtRepeatAccessKey"
         Me.txtRepeatAccessKey.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtRepeatAccessKey.Size = New System.Drawing.Size(440, 83)

@@ -47,7 +47,7 @@ Partial Class Page4
         'txtRepeatCommitKey
         '
         Me.txtRepeatCommitKey.Location = New System.Drawing.Point(30, 228)
-        Me.txtRepeatCommitKey.Multiline = True
+        Me.txtRepeatCommitKey.Multiline = False
         Me.txtRepeatCommitKey.Name = "txtRepeatCommitKey"
         Me.txtRepeatCommitKey.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtRepeatCommitKey.Size = New System.Drawing.Size(440, 83)
@@ -76,7 +76,7 @@ Partial Class Page4
         'txtCommitKey
         '
         Me.txtCommitKey.Location = New System.Drawing.Point(30, 121)
-        Me.txtCommitKey.Multiline = True
+        Me.txtCommitKey.Multiline = False
         Me.txtCommitKey.Name = "txtCommitKey"
         Me.txtCommitKey.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtCommitKey.Size = New System.Drawing.Size(440, 83)

@@ -48,7 +48,7 @@ Partial Class Page5
         'txtRepeatCommitKey
         '
         Me.txtRepeatCommitKey.Location = New System.Drawing.Point(30, 228)
-        Me.txtRepeatCommitKey.Multiline = True
+        Me.txtRepeatCommitKey.Multiline = False
         Me.txtRepeatCommitKey.Name = "txtRepeatCommitKey"
         Me.txtRepeatCommitKey.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtRepeatCommitKey.Size = New System.Drawing.Size(440, 83)
@@ -77,7 +77,7 @@ Partial Class Page5
         'txtCommitKey
         '
         Me.txtCommitKey.Location = New System.Drawing.Point(30, 121)
-        Me.txtCommitKey.Multiline = True
+        Me.txtCommitKey.Multiline = False
         Me.txtCommitKey.Name = "txtCommitKey"
         Me.txtCommitKey.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtCommitKey.Size = New System.Drawing.Size(440, 83)

@@ -45,7 +45,7 @@ Partial Class Page51
         'txtAnswer
         '
         Me.txtAnswer.Location = New System.Drawing.Point(30, 228)
-        Me.txtAnswer.Multiline = True
+        Me.txtAnswer.Multiline = False
         Me.txtAnswer.Name = "txtAnswer"
         Me.txtAnswer.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtAnswer.Size = New System.Drawing.Size(440, 83)

@@ -48,7 +48,7 @@ Public Class Page6
             End If
         Catch ex As Exception
             MessageBox.Show(TranslateResource("GenericMessage.ErrorProcedure", "Generic Error") + " in GetTotalCost Procedure", TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End
+            Return ""
         End Try
     End Function
 
@@ -56,7 +56,7 @@ Public Class Page6
     Private Sub TranslateForm()
         Try
             lblTitle1.Text = TranslateResource("WalletCreateNew.Page6.Section1Title", lblTitle1.Text)
-            lblDescription.Text = TranslateResource("WalletCreateNew.Page6.Description", lblTitle1.Text)
+            lblDescription.Text = TranslateResource("WalletCreateNew.Page6.Description", lblDescription.Text)
             btnPrintWallet.Text = TranslateResource("WalletCreateNew.Page6.PrintWallet", btnPrintWallet.Text)
             lblCostOfOperation.Text = TranslateResource("WalletCreateNew.Page6.TotalCost", lblCostOfOperation.Text)
             ' The cost is fetched once, at load, and this whole sentence is what gets printed
@@ -215,6 +215,7 @@ Public Class Page6
             Else
                 MessageBox.Show(TranslateResource("GenericMessage.ErrorProcedure", "Generic Error") + " (NoWalletCreated)", TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 RaiseEvent CloseWizard()
+                Return False
             End If
             Application.DoEvents()
             Return True
@@ -259,8 +260,8 @@ Public Class Page6
             Else
                 MessageBox.Show(TranslateResource("WalletCreateNew.NoCreationSupport", "The local save of the wallet was not successful due to a problem with the support. Change the path to continue. Alternatively, the operation will be canceled."), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' After a new path is chosen the save is tried again recursively; a failed retry
-                ' sets bolRollback so the remote wallet is rolled back.
-                If frmChangePath.ShowDialog = DialogResult.OK Then bolRollback = Not fnCreateLocalWallet()
+                ' or a cancelled dialog sets bolRollback so the remote wallet is rolled back.
+                If frmChangePath.ShowDialog = DialogResult.OK Then bolRollback = Not fnCreateLocalWallet() Else bolRollback = True
             End If
             Application.DoEvents()
         Catch ex As Exception
@@ -311,10 +312,11 @@ Public Class Page6
                 RaiseEvent CompleteProcedure()
             Else
                 MessageBox.Show(TranslateResource("WalletCreateNew.NoCreationSupport", "The local save of the wallet was not successful due to a problem with the support. Change the path to continue. Alternatively, the operation will be canceled."), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
             End If
             Application.DoEvents()
         Catch ex As Exception
-
+            Return False
         End Try
         Return True
     End Function

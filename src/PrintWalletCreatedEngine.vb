@@ -106,6 +106,7 @@ Public Class PrintWalletCreatedEngine
             posa2 = New Point(300, CInt(intVal + 17))
             intVal += 75
             g.DrawLine(Pen, posa1, posa2)
+            Pen.Dispose()
 
             'Costo operazione
             g.DrawString(Parent.CostOfTransaction, Parent.ReportSupportMinFont, Brushes.Black, 50, intVal)

@@ -96,7 +96,7 @@ Partial Class SearchWallet
         'txtAccessKEY
         '
         Me.txtAccessKEY.Location = New System.Drawing.Point(88, 160)
-        Me.txtAccessKEY.Multiline = True
+        Me.txtAccessKEY.Multiline = False
         Me.txtAccessKEY.Name = "txtAccessKEY"
         Me.txtAccessKEY.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtAccessKEY.Size = New System.Drawing.Size(457, 62)

@@ -158,7 +158,7 @@ Partial Class frmAcquireClusterCoin
         Me.txtClusterCoinPWD.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtClusterCoinPWD.Location = New System.Drawing.Point(12, 142)
-        Me.txtClusterCoinPWD.Multiline = True
+        Me.txtClusterCoinPWD.Multiline = False
         Me.txtClusterCoinPWD.Name = "txtClusterCoinPWD"
         Me.txtClusterCoinPWD.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtClusterCoinPWD.Size = New System.Drawing.Size(446, 62)

@@ -74,6 +74,7 @@ Public Class frmChangePath
             objDlgFolder.Description = TranslateResource("Browse.SelectForcePath", "Select Force Data Path")
         End If
         If objDlgFolder.ShowDialog() = DialogResult.OK Then txtForceDataPath.Text = objDlgFolder.SelectedPath
+        objDlgFolder.Dispose()
 
     End Sub
 End Class

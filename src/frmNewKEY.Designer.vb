@@ -87,7 +87,7 @@ Partial Class frmNewKEY
         'txtOldKEY
         '
         Me.txtOldKEY.Location = New System.Drawing.Point(30, 62)
-        Me.txtOldKEY.Multiline = True
+        Me.txtOldKEY.Multiline = False
         Me.txtOldKEY.Name = "txtOldKEY"
         Me.txtOldKEY.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtOldKEY.Size = New System.Drawing.Size(516, 62)
@@ -158,7 +158,7 @@ Partial Class frmNewKEY
         'txtRepeatNewKey
         '
         Me.txtRepeatNewKey.Location = New System.Drawing.Point(30, 330)
-        Me.txtRepeatNewKey.Multiline = True
+        Me.txtRepeatNewKey.Multiline = False
         Me.txtRepeatNewKey.Name = "txtRepeatNewKey"
         Me.txtRepeatNewKey.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtRepeatNewKey.Size = New System.Drawing.Size(513, 83)
@@ -187,7 +187,7 @@ Partial Class frmNewKEY
         'txtNewKEY
         '
         Me.txtNewKEY.Location = New System.Drawing.Point(30, 223)
-        Me.txtNewKEY.Multiline = True
+        Me.txtNewKEY.Multiline = False
         Me.txtNewKEY.Name = "txtNewKEY"
         Me.txtNewKEY.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtNewKEY.Size = New System.Drawing.Size(513, 83)

@@ -52,7 +52,7 @@ Partial Class frmRecoveryPassword
         Me.txtAnswer.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtAnswer.Location = New System.Drawing.Point(28, 174)
-        Me.txtAnswer.Multiline = True
+        Me.txtAnswer.Multiline = False
         Me.txtAnswer.Name = "txtAnswer"
         Me.txtAnswer.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtAnswer.Size = New System.Drawing.Size(484, 41)

@@ -103,7 +103,7 @@ Partial Class frmTransferFund
         Me.txtDisposeKEY.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtDisposeKEY.Location = New System.Drawing.Point(12, 265)
-        Me.txtDisposeKEY.Multiline = True
+        Me.txtDisposeKEY.Multiline = False
         Me.txtDisposeKEY.Name = "txtDisposeKEY"
         Me.txtDisposeKEY.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtDisposeKEY.Size = New System.Drawing.Size(488, 62)

@@ -185,7 +185,7 @@ Public Class frmTransferFund
                 ' For example, a balance of 250 and an amount of 40 gives 210.
                 tmpBalanceAfter = tmpValueCurrentBalance - tmpValueAmount
                 lblBalanceAfterValue.Text = ShowCurrencyValue(CStr(tmpBalanceAfter), True, TriState.True, False, "")
-                lblBalanceAfterChangeUserLocked.Text = "/ " & ShowCurrencyValue(CStr(tmpBalanceAfter), False, TriState.True, False, "")
+                lblBalanceAfterChangeUserLocked.Text = "/ " & ShowCurrencyValue(CStr(tmpBalanceAfter), False, TriState.False, False, "")
 
             Else
                 lblBalanceAfterValue.Text = "---"

@@ -656,12 +656,12 @@ Public Class frmWorkArea
             If savMain.CurrentWallet.ArchiveOperationList.Data.Count > 0 Then
 
                 For Each ItemOperation In savMain.CurrentWallet.ArchiveOperationList.Data
-                    blnDeleteLocal = fnRemoveSingleFile(ItemOperation.FileName)
+                    If blnDeleteLocal Then blnDeleteLocal = fnRemoveSingleFile(ItemOperation.FileName)
                 Next
 
             End If
 
-            ' Stops before the wallet file if the archive loop ends with a failed removal.
+            ' Stops before the wallet file if an archive file could not be removed.
             If Not blnDeleteLocal Then Return False
 
             blnDeleteLocal = True
@@ -675,7 +675,7 @@ Public Class frmWorkArea
     End Function
     ''' <summary>
     ''' Sends the admin and dispose keys that were stored by fnConfimDisposePassword. A False result
-    ''' from the server is reported to the user, while an exception returns False without a message.
+    ''' from the server and an exception both return False, each with its own message.
     ''' </summary>
     Private Function fnRemoveWalletFromNetwork() As Boolean
 
@@ -697,6 +697,7 @@ Public Class frmWorkArea
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ModuleMain.TranslateResource("GenericMessage.ErrorNetwork", "Problems of communication with the network. Try again later"), ModuleMain.TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
 
@@ -727,11 +728,12 @@ Public Class frmWorkArea
         If blnDeleteDefinive Then blnDeleteDefinive = MessageBox.Show(ModuleMain.TranslateResource("DeleteDefinitive.Warning", "All data in this portfolio will be destroyed.\nThis operation cannot revert.\n\nCancel the operation?"), ModuleMain.TranslateResource("MessageBox.Info", "Information"), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No
 
         ' Both the dispose key and the admin key are asked for before anything is removed, because
-        ' fnRemoveWalletFromNetwork sends both in its request.
+        ' fnRemoveWalletFromNetwork sends both in its request. The local files go only once the
+        ' network has removed the wallet.
         If blnDeleteDefinive Then blnDeleteDefinive = fnConfimDisposePassword()
         If blnDeleteDefinive Then blnDeleteDefinive = fnConfimDisposePassword(True)
-        If blnDeleteDefinive Then blnDeleteDefinive = fnRemoveLocalCopy()
         If blnDeleteDefinive Then blnDeleteDefinive = fnRemoveWalletFromNetwork()
+        If blnDeleteDefinive Then blnDeleteDefinive = fnRemoveLocalCopy()
 
         If blnDeleteDefinive Then
 

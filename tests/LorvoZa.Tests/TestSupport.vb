@@ -121,4 +121,20 @@ Public Module TestSupport
         frm.savMain.swMain.btnSearch.PerformClick()
         Application.DoEvents()
     End Sub
+
+    ''' <summary> True when the box draws two texts of one length alike, as a box that hides what is typed does. </summary>
+    Public Function Masks(ByVal box As TextBox) As Boolean
+        Dim typed As String = box.Text
+        Dim drawn As New List(Of Byte())
+        For Each text As String In {"Rex1", "Wolf"}
+            box.Text = text
+            Using image As New Drawing.Bitmap(box.Width, box.Height), stream As New IO.MemoryStream
+                box.DrawToBitmap(image, New Drawing.Rectangle(0, 0, box.Width, box.Height))
+                image.Save(stream, Drawing.Imaging.ImageFormat.Png)
+                drawn.Add(stream.ToArray())
+            End Using
+        Next
+        box.Text = typed
+        Return drawn(0).SequenceEqual(drawn(1))
+    End Function
 End Module

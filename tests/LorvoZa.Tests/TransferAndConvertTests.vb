@@ -56,6 +56,7 @@ Public Class TransferAndConvertTests
             ClickInFrontAndType(f.sfAmount.txtValue, "70")
             Assert.Equal("§ 70", f.sfAmount.RAWValue)
             Assert.Equal("§ 130", f.lblBalanceAfterValue.Text)
+            Assert.True(TestSupport.Masks(f.txtDisposeKEY))
             f.txtDisposeKEY.Text = TestSupport.DisposeKey
             f.OK_Button.PerformClick()
             Assert.Equal({"Operation complete successfully"}, d.Messages)

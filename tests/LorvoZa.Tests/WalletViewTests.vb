@@ -17,6 +17,7 @@ Public Class WalletViewTests
 
         Public Sub Search(id As String, key As String)
             View.swMain.txtWalletID.Text = id
+            Assert.True(TestSupport.Masks(View.swMain.txtAccessKEY))
             View.swMain.txtAccessKEY.Text = key
             View.swMain.btnSearch.PerformClick()
         End Sub

@@ -20,6 +20,7 @@ Public Class WizardTests
     End Function
 
     Private Shared Sub TypeKey(ByVal key As TextBox, ByVal repeat As TextBox, ByVal value As String, Optional ByVal repeatValue As String = Nothing)
+        Assert.True(TestSupport.Masks(key) AndAlso TestSupport.Masks(repeat))
         key.Text = value
         repeat.Text = If(repeatValue, value)
     End Sub
@@ -40,6 +41,7 @@ Public Class WizardTests
         TypeKey(w.pg5.txtCommitKey, w.pg5.txtRepeatCommitKey, TestSupport.AdminKey)
         w.navMain.btnNext.PerformClick()
         w.pg51.txtQuestion.Text = "First pet?"
+        Assert.True(TestSupport.Masks(w.pg51.txtAnswer))
         w.pg51.txtAnswer.Text = "Rex"
         w.navMain.btnNext.PerformClick()
         w.pg52.txtRecharge.Text = rechargeCode
@@ -149,6 +151,41 @@ Public Class WizardTests
             End Using
             Assert.Equal(DialogResult.Cancel, w.DialogResult)
             Assert.Empty(IO.Directory.GetFiles(DataPath))
+        Finally
+            w.PrepareToDestroy()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PriceServiceErrorIsShownAndTheWalletIsStillCreated()
+        Dim w As frmWalletCreateNew = OpenWizard(True)
+        Try
+            ' The kept client's channel is gone, so its next call throws, as on a network error.
+            CType(CacheServer.ConnectService("pricelistservices", "", False), LorvoZa.CHCServicePriceListService.PriceListServicesSoapClient).Abort()
+            Using d As New DialogAnswerer()
+                GoToCreation(w)
+                Assert.Equal({"Generic Error in GetTotalCost Procedure", Created}, d.Messages)
+            End Using
+            Assert.NotNull(OpenSaved(w.DataWalletCreated.Data.ID, AccessKey))
+        Finally
+            w.PrepareToDestroy()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FailedLocalSaveWithThePathDialogCancelledRemovesTheNetworkWallet()
+        Dim w As frmWalletCreateNew = OpenWizard(True)
+        Try
+            ' A data folder that cannot be written: its path runs through a file.
+            IO.File.WriteAllText(IO.Path.Combine(DataPath, "file"), "")
+            DataPath = IO.Path.Combine(DataPath, "file", "wallets")
+            Using d As New DialogAnswerer()
+                GoToCreation(w)
+                Assert.Equal({"The local save of the wallet was not successful due to a problem with the support. Change the path to continue. Alternatively, the operation will be canceled."}, d.Messages)
+            End Using
+            Assert.Equal(DialogResult.Cancel, w.DialogResult)
+            Dim network As LorvoZa.CHCService.WalletSoapClient = CacheServer.ConnectService("privatewallet", "", False)
+            Assert.False(network.Exist(w.DataWalletCreated.Data.ID, "YOUR_SERVICE_TOKEN"))
         Finally
             w.PrepareToDestroy()
         End Try

@@ -123,6 +123,7 @@ Public Class WorkAreaKeyTests
     ''' <summary> Fills frmNewKEY as a user does and clicks OK. </summary>
     Private Sub FillNewKey(f As Form, oldKey As String, newKey As String, Optional backup As Boolean = False)
         Dim k As LorvoZa.frmNewKEY = CType(f, LorvoZa.frmNewKEY)
+        Assert.True(TestSupport.Masks(k.txtOldKEY) AndAlso TestSupport.Masks(k.txtNewKEY) AndAlso TestSupport.Masks(k.txtRepeatNewKey))
         If k.txtOldKEY.Enabled Then k.txtOldKEY.Text = oldKey
         k.txtNewKEY.Text = newKey
         k.txtRepeatNewKey.Text = newKey
@@ -133,6 +134,7 @@ Public Class WorkAreaKeyTests
     ''' <summary> Answers frmRecoveryPassword's question and clicks OK; returns the question shown. </summary>
     Private Function AnswerRecovery(f As Form, answer As String) As String
         Dim r As LorvoZa.frmRecoveryPassword = CType(f, LorvoZa.frmRecoveryPassword)
+        Assert.True(TestSupport.Masks(r.txtAnswer))
         r.txtAnswer.Text = answer
         r.OK_Button.PerformClick()
         Return r.lblSecretQuestion.Text

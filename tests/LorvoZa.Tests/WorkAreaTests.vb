@@ -73,6 +73,7 @@ Public Class WorkAreaTests
             answerer.OnDialog = Sub(f)
                                     Dim dialog As LorvoZa.frmAcquireClusterCoin = f
                                     dialog.txtClusterCoinID.Text = "CC-0401-MENU"
+                                    Assert.True(TestSupport.Masks(dialog.txtClusterCoinPWD))
                                     dialog.txtClusterCoinPWD.Text = "wrong-key"
                                     dialog.OK_Button.PerformClick()
                                     dialog.txtClusterCoinPWD.Text = "menu-key-100"

@@ -51,6 +51,7 @@ Public Class WorkAreaWalletTests
                                     Dim request As LorvoZa.frmRequestKEY = TryCast(f, LorvoZa.frmRequestKEY)
                                     If request Is Nothing Then Exit Sub
                                     asked.Add(request.AdminMode)
+                                    Assert.True(TestSupport.Masks(request.txtDisposeKEY))
                                     request.txtDisposeKEY.Text = If(request.AdminMode, TestSupport.AdminKey, TestSupport.DisposeKey)
                                     request.OK_Button.PerformClick()
                                 End Sub
@@ -62,6 +63,27 @@ Public Class WorkAreaWalletTests
             Assert.Empty(IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath))
             Assert.False(frm.tsmmMenuDelete.Enabled)
             Assert.NotEqual(definitive, Account(wallet).Exist(wallet.Data.ID, "YOUR_AUTHORIZATION_CODE"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DefinitiveDeleteTheNetworkRefusesKeepsTheFiles()
+        TestSupport.UseStub()
+        Dim wallet As WalletEngine = TestSupport.CreateWalletWithLists(Access)
+        ' The dispose key is changed from elsewhere once it has been checked, so the network refuses the removal.
+        Dim elsewhere As New LorvoZa.CHCServiceAccount.ChangePasswordRequest With {.IsDispose = True, .OldPassword = TestSupport.DisposeKey, .NewPassword = "Other-Key-2", .SecureKEY = wallet.Data.SecureToken, .WalletAddress = wallet.Data.ID}
+        Using answerer As New DialogAnswerer(DialogResult.No), frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
+            answerer.OnDialog = Sub(f)
+                                    Dim request As LorvoZa.frmRequestKEY = CType(f, LorvoZa.frmRequestKEY)
+                                    request.txtDisposeKEY.Text = If(request.AdminMode, TestSupport.AdminKey, TestSupport.DisposeKey)
+                                    request.OK_Button.PerformClick()
+                                    If request.AdminMode Then Assert.True(Account(wallet).ChangePassword(elsewhere))
+                                End Sub
+            TestSupport.OpenWallet(frm, wallet, Access)
+            frm.tsmmDeleteDefinitive.PerformClick()
+            Assert.Equal({"Problem during delete a Network Wallet"}, answerer.Messages.Skip(1))
+            Assert.Equal(4, IO.Directory.GetFiles(LorvoZa.ModuleMain.DataPath).Length)
+            Assert.True(Account(wallet).Exist(wallet.Data.ID, "YOUR_AUTHORIZATION_CODE"))
         End Using
     End Sub
 
