@@ -72,7 +72,7 @@ Namespace AreaBootstrap
         Private Function fnTryFoundSettingsPath(ByVal strPath As String) As Boolean
             'crea file temporaneo
             Dim pathTemp As String = ""
-            pathTemp = IO.Path.Combine(strPath, IO.Path.GetFileName(IO.Path.GetTempFileName))
+            pathTemp = IO.Path.Combine(strPath, IO.Path.GetRandomFileName)
             Try
                 'scrive il file
                 Dim x As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(pathTemp, False)
@@ -99,7 +99,7 @@ Namespace AreaBootstrap
         Public Function SetPathAndSettings() As Boolean
             ' As in GetCurrentSettings, blnSuccess stays True while no folder has worked; the
             ' first folder where the settings save becomes SettingPath.
-            Dim blnSuccess As Boolean = True
+            Dim blnSuccess As Boolean = (SettingPath.Length = 0)
             ' When a settings file was already read, no save is attempted here.
             If SettingPath.Length = 0 Then
                 'prova a cercare il setting path nello start path
@@ -123,7 +123,7 @@ Namespace AreaBootstrap
         End Function
 
         ''' <summary>
-        ''' Always returns True, even when the file cannot be opened. LanguageToken is replaced only
+        ''' Returns False when the file cannot be opened or read. LanguageToken is replaced only
         ''' after the whole file is read, so a failure keeps the previous tokens.
         ''' </summary>
         Private Function fnReadLanguageApp(ByVal strFileName As String) As Boolean
@@ -160,6 +160,7 @@ Namespace AreaBootstrap
                 LanguageToken = newLanguageToken
             Catch ex As Exception
                 'errore nel caricamento
+                Return False
             End Try
             Return True
         End Function
@@ -167,7 +168,7 @@ Namespace AreaBootstrap
         Public Function ReadLanguageApp() As Boolean
             Dim pathFileLingua As String = ""
             ' With language IT, "C:\App\Wallet.exe" gives "C:\App\Wallet_IT.lang".
-            pathFileLingua = Application.ExecutablePath.ToString.Replace(".exe", "_" & Settings.Data.UseLanguage & ".lang")
+            pathFileLingua = Replace(Application.ExecutablePath.ToString, ".exe", "_" & Settings.Data.UseLanguage & ".lang", Compare:=CompareMethod.Text)
             If IO.File.Exists(pathFileLingua) Then
                 'try read language
                 If fnReadLanguageApp(pathFileLingua) Then
@@ -185,6 +186,7 @@ Namespace AreaBootstrap
             If IO.File.Exists(pathFileLingua) Then
                 'try read language
                 If fnReadLanguageApp(pathFileLingua) Then
+                    IO.File.Delete(pathFileLingua)
                     Return True
                 End If
             End If
@@ -210,6 +212,7 @@ Namespace AreaBootstrap
                 End Select
 
             Loop While blnSuccess
+            Return Not blnSuccess
         End Function
 
         Public ReadOnly Property Complete() As Boolean

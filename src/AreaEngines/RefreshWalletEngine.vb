@@ -293,11 +293,11 @@ Namespace AreaEngines
             RaiseEvent InitializeOperation()
             Application.DoEvents()
             Try
+                'recupera le eventuali situazioni non sistemate
+                If Not fnRecoveryFromDamageStatus() Then Return False
                 'scarica il file
                 data = ServerAccount.GetPendingOperations(WalletData.Data.ID, "<SERVICE_AUTHORIZATION_CODE>")
                 intTotalPending = data.Count
-                'recupera le eventuali situazioni non sistemate
-                If Not fnRecoveryFromDamageStatus() Then Return False
 
                 'per ogni operazione
                 For Each clsOperation As CHCServiceAccount.PendingOperation In data

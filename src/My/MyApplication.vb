@@ -9,9 +9,9 @@ Namespace My
         Private WithEvents Domain As AppDomain
 
         Private Function DomainCheck(sender As Object, e As ResolveEventArgs) As System.Reflection.Assembly Handles Domain.AssemblyResolve
-            If e.Name.Contains("zxing") Then
+            If e.Name.Contains("zxing") And Not e.Name.Contains("zxing.presentation") Then
                 Return System.Reflection.Assembly.Load(My.Resources.zxing)
-            ElseIf e.Name.Contains("zxing_presentation") Then
+            ElseIf e.Name.Contains("zxing.presentation") Then
                 Return System.Reflection.Assembly.Load(My.Resources.zxing_presentation)
             Else
                 Return Nothing

@@ -43,7 +43,7 @@ Public Class BootstrapTests
         boot.GetCurrentSettings()
         Assert.Equal(Application.StartupPath, SettingPath)
         Assert.Equal("http://127.0.0.1:9/dns.asmx", Settings.Data.URL_Main_DNS)
-        boot.SetPathAndSettings()
+        Assert.True(boot.SetPathAndSettings())
         Assert.Equal(IO.Path.GetTempPath().Trim, DataPath)
     End Sub
 
