@@ -110,7 +110,7 @@ Public Class NavigationBar
 
     End Sub
 
-    Private Sub BarraWizard_Enter(sender As System.Object, e As System.EventArgs) Handles MyBase.Enter
+    Private Sub NavigationBar_Enter(sender As System.Object, e As System.EventArgs) Handles MyBase.Enter
 
     End Sub
 

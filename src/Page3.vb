@@ -62,7 +62,7 @@ Public Class Page3
         End If
     End Sub
 
-    Private Sub Page2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Page3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TranslateForm()
     End Sub
 

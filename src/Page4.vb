@@ -61,7 +61,7 @@ Public Class Page4
             txtRepeatCommitKey.Text = txtCommitKey.Text
         End If
     End Sub
-    Private Sub Page3_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Page4_Load(sender As Object, e As EventArgs) Handles Me.Load
         TranslateForm()
     End Sub
 

@@ -74,7 +74,7 @@ Public Class Page5
         End If
     End Sub
 
-    Private Sub Page4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Page5_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TranslateForm()
     End Sub
 

@@ -406,7 +406,7 @@ Public Class Page6
     ''' The five rows must exist before StartOperation runs, since every step indexes m_Icon and
     ''' m_Label 0 to 4 in this order.
     ''' </summary>
-    Private Sub Page5_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Page6_Load(sender As Object, e As EventArgs) Handles Me.Load
         TranslateForm()
 
         sbWriteLine(1, TranslateResource("WalletCreateNew.Page6.Action1", "Network connection"))

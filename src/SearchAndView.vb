@@ -38,7 +38,7 @@ Public Class SearchAndView
         ' Reset first so the search view shows when this control is next displayed.
         ResetPosition() : RaiseEvent CloseMe()
     End Sub
-    Private Sub swMain_Load_1(sender As Object, e As EventArgs) Handles swMain.Load
+    Private Sub swMain_Load(sender As Object, e As EventArgs) Handles swMain.Load
 
     End Sub
     Private Sub ShowMain_RequestAccessKey(ByRef Value As String) Handles ShowMain.RequestAccessKey

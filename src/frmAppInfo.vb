@@ -1,6 +1,6 @@
 Public NotInheritable Class frmAppInfo
 
-    Private Sub AppInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAppInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Personalizza la form Finestra Informazioni in base alle informazioni dell'assembly
         Dim strTitle As String = ""
         If My.Application.Info.Title <> "" Then
