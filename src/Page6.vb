@@ -170,8 +170,8 @@ Public Class Page6
         Try
             ' At its only call the argument is the wallet ID, as with the account service in
             ' fnCheckNewerOperation.
-            Dim _Data As CHCService.WalletSoapClient = CacheServer.ConnectService("privatewallet", Address, False)
-            Return _Data.Exist(m_cls_WalletData.Data.ID, "YOUR_SERVICE_TOKEN")
+            Dim _Network As CHCService.WalletSoapClient = CacheServer.ConnectService("privatewallet", Address, False)
+            Return _Network.Exist(m_cls_WalletData.Data.ID, "YOUR_SERVICE_TOKEN")
         Catch ex As Exception
             MessageBox.Show(TranslateResource("GenericMessage.ErrorProcedure", "Generic Error") + " in RemoteTestWallet during Communication", TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
@@ -228,11 +228,11 @@ Public Class Page6
 
     Private Sub sbNetRoolbackCreationWallet()
         Try
-            Dim _Data As CHCService.WalletSoapClient = CacheServer.ConnectService("privatewallet", "", False)
+            Dim _Network As CHCService.WalletSoapClient = CacheServer.ConnectService("privatewallet", "", False)
             ' Rollback needs the admin and dispose keys plus the SecureToken returned by
             ' CreateNew, so it has to run while both wallet objects are still filled. Errors here
             ' are swallowed.
-            _Data.RoolbackCreation(m_cls_WalletData.Data.ID, "YOUR_SERVICE_TOKEN", m_cls_WalletUserData.AdminKey, m_cls_WalletUserData.DisposeKey, m_cls_WalletData.Data.SecureToken)
+            _Network.RoolbackCreation(m_cls_WalletData.Data.ID, "YOUR_SERVICE_TOKEN", m_cls_WalletUserData.AdminKey, m_cls_WalletUserData.DisposeKey, m_cls_WalletData.Data.SecureToken)
         Catch ex As Exception
 
         End Try
@@ -462,20 +462,20 @@ Public Class Page6
     Private Sub ppdMain_Shown(sender As Object, e As EventArgs) Handles ppdMain.Shown
         ' Relies on the internal name of the .NET Framework preview dialog's toolbar; item 0 is its
         ' standard Print button.
-        Dim tlsCustomURL As ToolStrip = ppdMain.Controls("toolStrip1")
-        If IsNothing(tlsCustomURL) Then
+        Dim tlsPreview As ToolStrip = ppdMain.Controls("toolStrip1")
+        If IsNothing(tlsPreview) Then
             Dim tlbMono As ToolBar = ppdMain.Controls.OfType(Of ToolBar)().First()
             ' The dialog is shown again on each click of Print private Wallet: one handler only.
             RemoveHandler tlbMono.ButtonClick, AddressOf sbMonoToolBarClick
             AddHandler tlbMono.ButtonClick, AddressOf sbMonoToolBarClick
             Return
         End If
-        tlsCustomURL.Items(0).Visible = False
+        tlsPreview.Items(0).Visible = False
 
-        Dim tlbURL As ToolStripItem
+        Dim tlbPrint As ToolStripItem
         ' The new button, added at the end with the same image, opens the printer dialog first
         ' instead of printing straight to the default printer.
-        tlbURL = tlsCustomURL.Items.Add(tlsCustomURL.Items(0).Image)
-        AddHandler tlbURL.Click, AddressOf sbPrintButton
+        tlbPrint = tlsPreview.Items.Add(tlsPreview.Items(0).Image)
+        AddHandler tlbPrint.Click, AddressOf sbPrintButton
     End Sub
 End Class

@@ -82,11 +82,11 @@ Public Class frmTransferFund
     ''' message and returns False.
     ''' </summary>
     Private Function fnProcessCommand() As Boolean
-        Dim tmpWalletDetail As CHCServiceAccount.AccountSoapClient
+        Dim tmpAccountService As CHCServiceAccount.AccountSoapClient
         Dim tmpInfoToSend As CHCServiceAccount.RequestTransferFund
         Try
 
-            tmpWalletDetail = CType(CacheServer.ConnectService("account", Me.CurrentDataWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
+            tmpAccountService = CType(CacheServer.ConnectService("account", Me.CurrentDataWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
             tmpInfoToSend = New CHCServiceAccount.RequestTransferFund
 
             tmpInfoToSend.Amount = Me.sfAmount.NumericValue.ToString
@@ -100,7 +100,7 @@ Public Class frmTransferFund
             tmpInfoToSend.WalletFrom = Me.CurrentDataWallet.Data.ID
             tmpInfoToSend.WalletTO = Me.txtWalletTo.Text
 
-            If Not tmpWalletDetail.TransferToWallet(tmpInfoToSend) Then
+            If Not tmpAccountService.TransferToWallet(tmpInfoToSend) Then
                 MessageBox.Show(TranslateResource("TransferCoin.DisposeError", "Problem during operation: Wallet wrong, Dispose Key wrong, Network error or Wallet corrupt"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 Return True
@@ -109,7 +109,7 @@ Public Class frmTransferFund
         Catch ex As Exception
             MessageBox.Show(TranslateResource("GenericMessage.ErrorProcedure", "Generic Error") & " in ProcessCommand", TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            tmpWalletDetail = Nothing
+            tmpAccountService = Nothing
             tmpInfoToSend = Nothing
         End Try
         Return False

@@ -680,7 +680,7 @@ Public Class frmWorkArea
     Private Function fnRemoveWalletFromNetwork() As Boolean
 
         Try
-            Dim VSC = CType(CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
+            Dim SVC = CType(CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
             Dim RqDelete As New CHCServiceAccount.RequestDeleteWallet
 
             RqDelete.AuthorizationCode = "YOUR_AUTHORIZATION_CODE"
@@ -689,7 +689,7 @@ Public Class frmWorkArea
             RqDelete.ConsolidateKEY = m_str_ConsolidateKEY
             RqDelete.WalletAddress = savMain.CurrentWallet.Data.ID
 
-            If VSC.RemoveWalet(RqDelete) Then
+            If SVC.RemoveWalet(RqDelete) Then
                 Return True
             Else
                 MessageBox.Show(ModuleMain.TranslateResource("DeleteDefinitive.NetworkProblem", "Problem during delete a Network Wallet"), ModuleMain.TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -877,7 +877,7 @@ Public Class frmWorkArea
 
         Try
 
-            Dim VSC = CType(ModuleMain.CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
+            Dim SVC = CType(ModuleMain.CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
             Dim Rq As New CHCServiceAccount.ChangePasswordRequest
 
             Rq.AuthorizationCode = "YOUR_AUTHORIZATION_CODE"
@@ -889,7 +889,7 @@ Public Class frmWorkArea
 
             ' A False result from the server and an exception both return False, each with its own
             ' message.
-            If VSC.ChangePassword(Rq) Then
+            If SVC.ChangePassword(Rq) Then
                 Return True
             Else
                 MessageBox.Show(ModuleMain.TranslateResource("NewKEY.ChangeError", "Error during change the password"), ModuleMain.TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -982,7 +982,7 @@ Public Class frmWorkArea
 
                     Try
 
-                        Dim VSC = CType(ModuleMain.CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
+                        Dim SVC = CType(ModuleMain.CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
                         Dim Rq As New CHCServiceAccount.RecoveryPasswordRequest
 
                         Rq.AuthorizationCode = "YOUR_AUTHORIZATION_CODE"
@@ -992,7 +992,7 @@ Public Class frmWorkArea
                         Rq.WalletAddress = savMain.CurrentWallet.Data.ID
                         Rq.Answer = strAnswer
 
-                        Return VSC.RecoveryPassword(Rq)
+                        Return SVC.RecoveryPassword(Rq)
 
                     Catch ex As Exception
 

@@ -75,9 +75,9 @@ Namespace AreaBootstrap
             pathTemp = IO.Path.Combine(strPath, IO.Path.GetRandomFileName)
             Try
                 'scrive il file
-                Dim x As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(pathTemp, False)
-                x.WriteLine("Test")
-                x.Close()
+                Dim writer As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(pathTemp, False)
+                writer.WriteLine("Test")
+                writer.Close()
                 'verifica se è scrivibile
                 IO.File.Delete(pathTemp)
 
