@@ -220,7 +220,7 @@ Public Module ModuleMain
                 ' blnOnlyFormat keeps the conversion symbol and the decimal rule but skips
                 ' multiplying by the rate.
                 If Not blnOnlyFormat Then
-                    decValueTemp = CType(Value, Decimal) * CType(ChangeCurrency.ChangeValue, Decimal)
+                    decValueTemp = decValueTemp * CType(ChangeCurrency.ChangeValue, Decimal)
                 End If
 
                 'Dò i numeri decimali

@@ -3,20 +3,20 @@ Public Class Page2
         Get
             ' TestEmptyValue decides what counts as empty, and WalletName still returns the text
             ' exactly as typed.
-            Return TestEmptyValue(txtName.Text.ToString)
+            Return TestEmptyValue(txtName.Text)
         End Get
     End Property
 
     Public ReadOnly Property WalletName() As String
         Get
-            Return txtName.Text.ToString
+            Return txtName.Text
         End Get
     End Property
 
     Public ReadOnly Property Annotation() As String
         Get
             ' The note is optional and multiline, so this can be empty or hold line breaks.
-            Return txtAnnotation.Text.ToString
+            Return txtAnnotation.Text
         End Get
     End Property
 

@@ -16,17 +16,17 @@ Public Class Page3
     End Property
     Public ReadOnly Property PasswordEmpty As Boolean
         Get
-            Return TestEmptyValue(txtAccessKey.Text.ToString())
+            Return TestEmptyValue(txtAccessKey.Text)
         End Get
     End Property
     Public ReadOnly Property RepeatPasswordEmpty As Boolean
         Get
-            Return TestEmptyValue(txtRepeatAccessKey.Text.ToString())
+            Return TestEmptyValue(txtRepeatAccessKey.Text)
         End Get
     End Property
     Public ReadOnly Property AccessKey As String
         Get
-            Return txtAccessKey.Text.ToString()
+            Return txtAccessKey.Text
         End Get
     End Property
     Public ReadOnly Property IsComplexPassword As Boolean
@@ -56,7 +56,7 @@ Public Class Page3
 
     Private Sub ProposePassword()
         ' Only fills an empty box, so a typed or file-loaded key is never overwritten.
-        If txtAccessKey.Text.ToString.Length = 0 Then
+        If txtAccessKey.Text.Length = 0 Then
             txtAccessKey.Text = PasswordGenerator()
             txtRepeatAccessKey.Text = txtAccessKey.Text
         End If

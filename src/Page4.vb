@@ -18,17 +18,17 @@ Public Class Page4
     End Property
     Public ReadOnly Property PasswordEmpty As Boolean
         Get
-            Return TestEmptyValue(txtCommitKey.Text.ToString())
+            Return TestEmptyValue(txtCommitKey.Text)
         End Get
     End Property
     Public ReadOnly Property RepeatPasswordEmpty As Boolean
         Get
-            Return TestEmptyValue(txtRepeatCommitKey.Text.ToString())
+            Return TestEmptyValue(txtRepeatCommitKey.Text)
         End Get
     End Property
     Public ReadOnly Property DisposeKey As String
         Get
-            Return txtCommitKey.Text.ToString()
+            Return txtCommitKey.Text
         End Get
     End Property
     Public ReadOnly Property IsComplexPassword As Boolean
@@ -54,7 +54,7 @@ Public Class Page4
         End Try
     End Sub
     Private Sub ProposePassword()
-        If (txtCommitKey.Text.ToString().Length = 0) Then
+        If (txtCommitKey.Text.Length = 0) Then
             txtCommitKey.Text = PasswordGenerator()
             ' Copies the generated key into the repeat box so that PasswordSame is true without
             ' retyping.

@@ -21,19 +21,19 @@ Public Class Page5
 
     Public ReadOnly Property PasswordEmpty As Boolean
         Get
-            Return (TestEmptyValue(txtCommitKey.Text.ToString()))
+            Return (TestEmptyValue(txtCommitKey.Text))
         End Get
     End Property
 
     Public ReadOnly Property RepeatPasswordEmpty As Boolean
         Get
-            Return (TestEmptyValue(txtRepeatCommitKey.Text.ToString()))
+            Return (TestEmptyValue(txtRepeatCommitKey.Text))
         End Get
     End Property
 
     Public ReadOnly Property AdminKey As String
         Get
-            Return txtCommitKey.Text.ToString()
+            Return txtCommitKey.Text
         End Get
     End Property
 
@@ -68,7 +68,7 @@ Public Class Page5
     ''' one. The repeat box gets the same value so PasswordSame holds.
     ''' </summary>
     Public Sub ProposePassword()
-        If (txtCommitKey.Text.ToString().Length = 0) Then
+        If (txtCommitKey.Text.Length = 0) Then
             txtCommitKey.Text = PasswordGenerator()
             txtRepeatCommitKey.Text = txtCommitKey.Text
         End If

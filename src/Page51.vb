@@ -2,13 +2,13 @@ Public Class Page51
 
     Public ReadOnly Property QuestionEmpty As Boolean
         Get
-            Return (TestEmptyValue(txtQuestion.Text.ToString()))
+            Return (TestEmptyValue(txtQuestion.Text))
         End Get
     End Property
 
     Public ReadOnly Property AnswerEmpty As Boolean
         Get
-            Return (TestEmptyValue(txtAnswer.Text.ToString()))
+            Return (TestEmptyValue(txtAnswer.Text))
         End Get
     End Property
 

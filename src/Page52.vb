@@ -1,13 +1,13 @@
 Public Class Page52
     Public ReadOnly Property RechargeEmpty As Boolean
         Get
-            Return TestEmptyValue(txtRecharge.Text.ToString)
+            Return TestEmptyValue(txtRecharge.Text)
         End Get
     End Property
 
     Public ReadOnly Property UnlockEmpty As Boolean
         Get
-            Return TestEmptyValue(txtUnlockCode.Text.ToString)
+            Return TestEmptyValue(txtUnlockCode.Text)
         End Get
     End Property
 
@@ -43,7 +43,7 @@ Public Class Page52
     Private Sub txtRecharge_TextChanged(sender As Object, e As EventArgs) Handles txtRecharge.TextChanged
         ' A whitespace-only code counts as empty and also clears the password, so a password never
         ' stays without a code.
-        If txtRecharge.Text.ToString.Trim.Length = 0 Then
+        If txtRecharge.Text.Trim.Length = 0 Then
             txtUnlockCode.Text = ""
         End If
     End Sub

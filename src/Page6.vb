@@ -61,7 +61,7 @@ Public Class Page6
             lblCostOfOperation.Text = TranslateResource("WalletCreateNew.Page6.TotalCost", lblCostOfOperation.Text)
             ' The cost is fetched once, at load, and this whole sentence is what gets printed
             ' later.
-            lblCostOfOperation.Text = lblCostOfOperation.Text.ToString.Replace("%TotalCost%", fnGetTotalCost)
+            lblCostOfOperation.Text = lblCostOfOperation.Text.Replace("%TotalCost%", fnGetTotalCost)
             lblTimeOperation.Text = TranslateResource("WalletCreateNew.Page6.OperationTime", lblTimeOperation.Text)
             lblWalletID.Text = TranslateResource("WalletCreateNew.Page6.WalletID", "Address") + ": ---"
         Catch ex As Exception

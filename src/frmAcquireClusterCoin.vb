@@ -44,12 +44,12 @@ Public Class frmAcquireClusterCoin
     Private Function fnVerifyInsertData() As Boolean
 
         'verifico che un ClusterCoin sia stato selezionato
-        If txtClusterCoinID.Text.ToString.Length = 0 Then
+        If txtClusterCoinID.Text.Length = 0 Then
             MessageBox.Show(TranslateResource("AcquireClusterCoin.IDEmpty", "Insert an Address of Cluster Coin"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
 
-        If txtClusterCoinPWD.Text.ToString.Length = 0 Then
+        If txtClusterCoinPWD.Text.Length = 0 Then
             MessageBox.Show(TranslateResource("AcquireClusterCoin.PWDEmpty", "Insert a Private Key of Cluster Coin"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If

@@ -41,11 +41,11 @@ Public Class frmChangePath
             Exit Sub
         End If
         ' An empty box still returns OK but leaves Path or DataPath unchanged.
-        If txtForceDataPath.Text.ToString.Length <> 0 Then
+        If txtForceDataPath.Text.Length <> 0 Then
             If m_bln_ReturnPathMode = True Then
-                Path = txtForceDataPath.Text.ToString
+                Path = txtForceDataPath.Text
             Else
-                DataPath = txtForceDataPath.Text.ToString
+                DataPath = txtForceDataPath.Text
             End If
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

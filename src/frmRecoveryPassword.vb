@@ -47,7 +47,7 @@ Public Class frmRecoveryPassword
             lblSecretQuestion.Text = _S_Server.GetRecoveryAnswer("SERVICE_ACCESS_KEY", CurrentWalletID, Me.SecureKEY)
             ' An empty question means the wallet has no recovery mode, so the dialog closes as
             ' Cancel.
-            If lblSecretQuestion.Text.ToString.Length > 0 Then
+            If lblSecretQuestion.Text.Length > 0 Then
                 Return True
             Else
                 MessageBox.Show(TranslateResource("Recovery.NoRecoveryMode", "The Wallet does not have a credential recovery mode"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -50,7 +50,7 @@ Public Class frmRequestKEY
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         ' Only an empty box is blocked here; spaces alone still go to the service.
-        If txtDisposeKEY.Text.ToString.Length = 0 Then
+        If txtDisposeKEY.Text.Length = 0 Then
             MessageBox.Show(TranslateResource("RequestKEY.PWDEmpty", "Insert a request Key"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

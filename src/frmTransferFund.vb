@@ -61,7 +61,7 @@ Public Class frmTransferFund
     Private Function fnValidateData() As Boolean
         ' Checks run in order and only the first failure is shown: address, amount, availability,
         ' key.
-        If txtWalletTo.Text.ToString.Length = 0 Then
+        If txtWalletTo.Text.Length = 0 Then
             MessageBox.Show(TranslateResource("TransferCoin.AddressCoinEmpty", "Insert an Address to transfer"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         ElseIf Me.sfAmount.NumericValue = 0 Then
@@ -70,7 +70,7 @@ Public Class frmTransferFund
         ElseIf CDbl(CurrentDataWallet.Data.BalanceAvailable) - Me.sfAmount.NumericValue < 0 Then
             MessageBox.Show(TranslateResource("TransferCoin.AmountTooLarge", "The amount exceeds its availability"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
-        ElseIf txtDisposeKEY.Text.ToString.Length = 0 Then
+        ElseIf txtDisposeKEY.Text.Length = 0 Then
             MessageBox.Show(TranslateResource("TransferCoin.DisposeKEYEmpty", "Insert a Dispose KEY"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         Else

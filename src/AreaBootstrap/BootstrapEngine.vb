@@ -168,7 +168,7 @@ Namespace AreaBootstrap
         Public Function ReadLanguageApp() As Boolean
             Dim pathFileLingua As String = ""
             ' With language IT, "C:\App\Wallet.exe" gives "C:\App\Wallet_IT.lang".
-            pathFileLingua = Replace(Application.ExecutablePath.ToString, ".exe", "_" & Settings.Data.UseLanguage & ".lang", Compare:=CompareMethod.Text)
+            pathFileLingua = Replace(Application.ExecutablePath, ".exe", "_" & Settings.Data.UseLanguage & ".lang", Compare:=CompareMethod.Text)
             If IO.File.Exists(pathFileLingua) Then
                 'try read language
                 If fnReadLanguageApp(pathFileLingua) Then
@@ -180,7 +180,7 @@ Namespace AreaBootstrap
             ' ToLower matches the upper-case codes stored by the defaults.
             Select Case Settings.Data.UseLanguage.ToLower
                 Case "it"
-                    IO.File.WriteAllText(pathFileLingua, My.Resources.LorvoZa_it.ToString)
+                    IO.File.WriteAllText(pathFileLingua, My.Resources.LorvoZa_it)
             End Select
             'verifica dell'esistenza e prova a leggerla
             If IO.File.Exists(pathFileLingua) Then
