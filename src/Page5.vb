@@ -79,8 +79,7 @@ Public Class Page5
     End Sub
 
     Private Sub btnBrowse_Click(sender As Object, e As EventArgs) Handles btnBrowse.Click
-        Dim result As DialogResult = ofdMain.ShowDialog()
-        If (result = DialogResult.OK) Then
+        If (ofdMain.ShowDialog() = DialogResult.OK) Then
 
             Dim fi As System.IO.FileInfo
             fi = New System.IO.FileInfo(ofdMain.FileName)

@@ -346,12 +346,9 @@ Public Class Page6
 
             Try
                 Dim barcodeWriter As ZXing.IBarcodeWriter(Of Bitmap) = New ZXing.BarcodeWriter With {.Format = ZXing.BarcodeFormat.QR_CODE}
-                Dim resultBitmap As Bitmap
                 ' The QR code encodes the wallet ID. If encoding fails the picture stays empty and
                 ' printing passes Nothing as QrCode.
-                Dim zx As Bitmap = barcodeWriter.Write(m_cls_WalletData.Data.ID)
-                resultBitmap = New Bitmap(zx)
-                pctQRCode.Image = resultBitmap
+                pctQRCode.Image = New Bitmap(barcodeWriter.Write(m_cls_WalletData.Data.ID))
             Catch ex As Exception
 
             End Try

@@ -93,8 +93,7 @@ Public Class frmRequestKEY
     End Sub
 
     Private Sub btnFileDisposeKey_Click(sender As Object, e As EventArgs) Handles btnFileDisposeKey.Click
-        Dim tmp_Result As DialogResult = ofdMain.ShowDialog()
-        If tmp_Result = DialogResult.OK Then
+        If ofdMain.ShowDialog() = DialogResult.OK Then
             Dim tmp_File As New System.IO.FileInfo(ofdMain.FileName)
             ' Files over 1024 bytes are rejected before reading; exactly 1024 still loads. The
             ' whole text becomes the key, including any trailing newline.

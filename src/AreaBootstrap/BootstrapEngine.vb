@@ -9,14 +9,12 @@ Namespace AreaBootstrap
         ''' set only when that file reads back, so a folder without a readable file returns False.
         ''' </summary>
         Private Function fnReadSettingPreviousFrom(ByVal TryPath As String) As Boolean
-            Dim PathSettings As String = ""
-            PathSettings = TryPath
-            If IO.Directory.Exists(PathSettings) Then
+            If IO.Directory.Exists(TryPath) Then
                 'setta settings path
-                Settings.FileName = PathSettings
+                Settings.FileName = TryPath
                 'legge settings
                 If Settings.Read() Then
-                    SettingPath = PathSettings
+                    SettingPath = TryPath
                     Return True
                 End If
             End If
@@ -129,7 +127,6 @@ Namespace AreaBootstrap
         Private Function fnReadLanguageApp(ByVal strFileName As String) As Boolean
             Try
                 Dim newLanguageToken As New Dictionary(Of String, String)
-                newLanguageToken = New Dictionary(Of String, String)
                 'legge il file delle traduzioni
                 HaveLanguage = True
                 Dim sr As IO.StreamReader = New IO.StreamReader(strFileName)
