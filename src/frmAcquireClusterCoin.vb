@@ -128,8 +128,8 @@ Public Class frmAcquireClusterCoin
                 Return
             End If
 
-            ' The whole file replaces the password, including any trailing newline, which the
-            ' multiline box keeps and sends as-is.
+            ' The whole file replaces the password, including any trailing newline, which the box
+            ' keeps and sends as-is.
             txtClusterCoinPWD.Text = My.Computer.FileSystem.ReadAllText(ofdMain.FileName)
 
         End If

@@ -139,8 +139,7 @@ Public Class frmTransferFund
             If tmpInfoFile.Length > 1024 Then
                 MessageBox.Show(TranslateResource("WalletCreateNew.FileTooLong", "File too long"), TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                ' The whole file becomes the key, line breaks included, because the box is
-                ' multiline.
+                ' The whole file becomes the key, line breaks included.
                 txtDisposeKEY.Text = My.Computer.FileSystem.ReadAllText(Me.ofdMain.FileName)
             End If
         End If
