@@ -5,7 +5,6 @@ Option Explicit On
 Namespace CHCServiceCurrencies
     
     ''' <summary>
-    ''' Declared in this namespace, so Currency here is this class and not System.Currency.
     ''' EquivalentCHCS is how many CHCS one unit of the currency is worth, so the rate from CHCS
     ''' is 1 / EquivalentCHCS.
     ''' </summary>
