@@ -9,10 +9,10 @@ Namespace My
         Private WithEvents Domain As AppDomain
 
         Private Function DomainCheck(sender As Object, e As ResolveEventArgs) As System.Reflection.Assembly Handles Domain.AssemblyResolve
-            If e.Name.Contains("zxing") And Not e.Name.Contains("zxing.presentation") Then
-                Return System.Reflection.Assembly.Load(My.Resources.zxing)
-            ElseIf e.Name.Contains("zxing.presentation") Then
+            If e.Name.Contains("zxing.presentation") Then
                 Return System.Reflection.Assembly.Load(My.Resources.zxing_presentation)
+            ElseIf e.Name.Contains("zxing") Then
+                Return System.Reflection.Assembly.Load(My.Resources.zxing)
             Else
                 Return Nothing
             End If
