@@ -497,9 +497,10 @@ Public Class frmWorkArea
     ''' </summary>
     Private Sub tsmmAcquireClusterCoin_Click(sender As Object, e As EventArgs) Handles tsmmAcquireClusterCoin.Click
 
-        Dim frmAcquire As frmAcquireClusterCoin = New frmAcquireClusterCoin
-        frmAcquire.CurrentWalletID = tstbWallet.Text
-        If frmAcquire.ShowDialog() = DialogResult.OK Then savMain.RefreshDataWallet()
+        Using frmAcquire As frmAcquireClusterCoin = New frmAcquireClusterCoin
+            frmAcquire.CurrentWalletID = tstbWallet.Text
+            If frmAcquire.ShowDialog() = DialogResult.OK Then savMain.RefreshDataWallet()
+        End Using
 
     End Sub
     Private Sub frmWorkArea_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -538,6 +539,7 @@ Public Class frmWorkArea
         Finally
 
             frmTransfer.CurrentDataWallet = Nothing
+            frmTransfer.Dispose()
             frmTransfer = Nothing
 
         End Try
@@ -583,30 +585,32 @@ Public Class frmWorkArea
 
         Try
 
-            With New frmRequestKEY
+            Using frmRequest As New frmRequestKEY
+                With frmRequest
 
-                .AdminMode = blnAdminMode
-                .CurrentWalletID = savMain.CurrentWallet.Data.ID
-                .SecureKEY = savMain.CurrentWallet.Data.SecureToken
+                    .AdminMode = blnAdminMode
+                    .CurrentWalletID = savMain.CurrentWallet.Data.ID
+                    .SecureKEY = savMain.CurrentWallet.Data.SecureToken
 
-                If .ShowDialog() = DialogResult.OK Then
+                    If .ShowDialog() = DialogResult.OK Then
 
-                    If blnAdminMode Then
-                        ' The key is kept in a field rather than returned, because
-                        ' fnRemoveWalletFromNetwork reads both stored keys later in the same
-                        ' deletion.
-                        m_str_AdministrationKEY = .KEYValue
-                    Else
-                        m_str_ConsolidateKEY = .KEYValue
+                        If blnAdminMode Then
+                            ' The key is kept in a field rather than returned, because
+                            ' fnRemoveWalletFromNetwork reads both stored keys later in the same
+                            ' deletion.
+                            m_str_AdministrationKEY = .KEYValue
+                        Else
+                            m_str_ConsolidateKEY = .KEYValue
+                        End If
+
+                        Return True
+
                     End If
 
-                    Return True
+                    Return False
 
-                End If
-
-                Return False
-
-            End With
+                End With
+            End Using
 
         Catch ex As Exception
             Return False
@@ -910,49 +914,51 @@ Public Class frmWorkArea
 
         Try
 
-            With New frmNewKEY
+            Using frmKey As New frmNewKEY
+                With frmKey
 
-                .WalletAddress = savMain.CurrentWallet.Data.ID
-                .FileName = savMain.CurrentWallet.FileName
-                If blnPrivateKey Then
-                    .Mode = frmNewKEY.EnumFieldType.AccessKEY
-                ElseIf blnDispose Then
-                    .Mode = frmNewKEY.EnumFieldType.CommitKEY
-                Else
-                    .Mode = frmNewKEY.EnumFieldType.AdminKEY
-                End If
-
-                .SecureKEY = savMain.CurrentWallet.Data.SecureToken
-
-                If .ShowDialog = DialogResult.OK Then
-
-                    If .MakeBackup Then
-
-                        ' When the user asks for a backup, it must finish before any file is
-                        ' rewritten, so a failed copy leaves every file under its old key.
-                        If Not fnMakeBackupFile() Then
-                            Return False
-                        End If
-
-                        Return fnChangeLocalKEY(.OldKEY, .NewKEY)
-
+                    .WalletAddress = savMain.CurrentWallet.Data.ID
+                    .FileName = savMain.CurrentWallet.FileName
+                    If blnPrivateKey Then
+                        .Mode = frmNewKEY.EnumFieldType.AccessKEY
+                    ElseIf blnDispose Then
+                        .Mode = frmNewKEY.EnumFieldType.CommitKEY
                     Else
+                        .Mode = frmNewKEY.EnumFieldType.AdminKEY
+                    End If
 
-                        ' The private key lives only in the local files. The dispose and admin
-                        ' keys are changed on the server through fnChangePassword.
-                        If blnPrivateKey Then
+                    .SecureKEY = savMain.CurrentWallet.Data.SecureToken
+
+                    If .ShowDialog = DialogResult.OK Then
+
+                        If .MakeBackup Then
+
+                            ' When the user asks for a backup, it must finish before any file is
+                            ' rewritten, so a failed copy leaves every file under its old key.
+                            If Not fnMakeBackupFile() Then
+                                Return False
+                            End If
+
                             Return fnChangeLocalKEY(.OldKEY, .NewKEY)
+
                         Else
-                            Return fnChangePassword(blnDispose, .OldKEY, .NewKEY)
+
+                            ' The private key lives only in the local files. The dispose and admin
+                            ' keys are changed on the server through fnChangePassword.
+                            If blnPrivateKey Then
+                                Return fnChangeLocalKEY(.OldKEY, .NewKEY)
+                            Else
+                                Return fnChangePassword(blnDispose, .OldKEY, .NewKEY)
+                            End If
+
                         End If
 
                     End If
 
-                End If
+                    Return False
 
-                Return False
-
-            End With
+                End With
+            End Using
 
         Catch ex As Exception
             Return False
@@ -967,48 +973,50 @@ Public Class frmWorkArea
 
         Try
 
-            With New frmNewKEY
+            Using frmKey As New frmNewKEY
+                With frmKey
 
-                .WalletAddress = savMain.CurrentWallet.Data.ID
-                .Recovery = True
+                    .WalletAddress = savMain.CurrentWallet.Data.ID
+                    .Recovery = True
 
-                If blnAdminMode Then
-                    .Mode = frmNewKEY.EnumFieldType.AdminKEY
-                Else
-                    .Mode = frmNewKEY.EnumFieldType.CommitKEY
-                End If
+                    If blnAdminMode Then
+                        .Mode = frmNewKEY.EnumFieldType.AdminKEY
+                    Else
+                        .Mode = frmNewKEY.EnumFieldType.CommitKEY
+                    End If
 
-                If .ShowDialog = DialogResult.OK Then
+                    If .ShowDialog = DialogResult.OK Then
 
-                    Try
+                        Try
 
-                        Dim SVC = CType(ModuleMain.CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
-                        Dim Rq As New CHCServiceAccount.RecoveryPasswordRequest
+                            Dim SVC = CType(ModuleMain.CacheServer.ConnectService("account", savMain.CurrentWallet.Data.ID, False), CHCServiceAccount.AccountSoapClient)
+                            Dim Rq As New CHCServiceAccount.RecoveryPasswordRequest
 
-                        Rq.AuthorizationCode = "YOUR_AUTHORIZATION_CODE"
-                        Rq.IsDispose = Not blnAdminMode
-                        Rq.NewPassword = .NewKEY
-                        Rq.SecureKEY = savMain.CurrentWallet.Data.SecureToken
-                        Rq.WalletAddress = savMain.CurrentWallet.Data.ID
-                        Rq.Answer = strAnswer
+                            Rq.AuthorizationCode = "YOUR_AUTHORIZATION_CODE"
+                            Rq.IsDispose = Not blnAdminMode
+                            Rq.NewPassword = .NewKEY
+                            Rq.SecureKEY = savMain.CurrentWallet.Data.SecureToken
+                            Rq.WalletAddress = savMain.CurrentWallet.Data.ID
+                            Rq.Answer = strAnswer
 
-                        Return SVC.RecoveryPassword(Rq)
+                            Return SVC.RecoveryPassword(Rq)
 
-                    Catch ex As Exception
+                        Catch ex As Exception
 
-                        ' After this message the function ends without a Return, so VB returns the
-                        ' default False.
-                        MessageBox.Show(ModuleMain.TranslateResource("GenericMessage.ErrorProcedure", "Generic Error") + " in Complete Recovery Password", ModuleMain.TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            ' After this message the function ends without a Return, so VB returns the
+                            ' default False.
+                            MessageBox.Show(ModuleMain.TranslateResource("GenericMessage.ErrorProcedure", "Generic Error") + " in Complete Recovery Password", ModuleMain.TranslateResource("MessageBox.Error", "Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-                    End Try
+                        End Try
 
-                Else
+                    Else
 
-                    Return False
+                        Return False
 
-                End If
+                    End If
 
-            End With
+                End With
+            End Using
 
 
         Catch ex As Exception
@@ -1034,11 +1042,13 @@ Public Class frmWorkArea
 
             ' In ReturnPathMode the dialog only returns the chosen folder, and the backup is
             ' written there instead of the default one.
-            With New frmChangePath
-                .ReturnPathMode = True
-                If .ShowDialog() = DialogResult.OK Then Return fnMakeBackupFile(.Path)
-                Return False
-            End With
+            Using frmPath As New frmChangePath
+                With frmPath
+                    .ReturnPathMode = True
+                    If .ShowDialog() = DialogResult.OK Then Return fnMakeBackupFile(.Path)
+                    Return False
+                End With
+            End Using
 
         Catch ex As Exception
             Return False
@@ -1055,16 +1065,18 @@ Public Class frmWorkArea
     Private Function fnRecoveryPassword(Optional blnAdminMode As Boolean = False) As Boolean
         Try
 
-            With New frmRecoveryPassword
-                .AdminMode = blnAdminMode
-                .CurrentWalletID = savMain.CurrentWallet.Data.ID
-                .SecureKEY = savMain.CurrentWallet.Data.SecureToken
-                If .ShowDialog() = DialogResult.OK Then
-                    Return fnCompleteRecoveryPassword(blnAdminMode, .Answer)
-                Else
-                    Return False
-                End If
-            End With
+            Using frmRecovery As New frmRecoveryPassword
+                With frmRecovery
+                    .AdminMode = blnAdminMode
+                    .CurrentWalletID = savMain.CurrentWallet.Data.ID
+                    .SecureKEY = savMain.CurrentWallet.Data.SecureToken
+                    If .ShowDialog() = DialogResult.OK Then
+                        Return fnCompleteRecoveryPassword(blnAdminMode, .Answer)
+                    Else
+                        Return False
+                    End If
+                End With
+            End Using
 
         Catch ex As Exception
 
@@ -1084,9 +1096,9 @@ Public Class frmWorkArea
 
         Try
 
-            With New frmFastConvert
-                .ShowDialog()
-            End With
+            Using frmConvert As New frmFastConvert
+                frmConvert.ShowDialog()
+            End Using
 
         Catch ex As Exception
 
@@ -1097,9 +1109,9 @@ Public Class frmWorkArea
 
         Try
 
-            With New frmAppInfo
-                .ShowDialog()
-            End With
+            Using frmInfo As New frmAppInfo
+                frmInfo.ShowDialog()
+            End Using
 
         Catch ex As Exception
 

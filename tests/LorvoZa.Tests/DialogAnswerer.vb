@@ -57,17 +57,9 @@ Public Class DialogAnswerer
         If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
     End Sub
 
-    ''' <summary>
-    ''' The dialogs are disposed here, on the UI thread: the program leaves its closed dialogs to the
-    ''' garbage collector, and Mono's finalizer of a form once owned by another lays the owner out
-    ''' on the finalizer thread, which can fail and end the test run.
-    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         m_Timer.Stop()
         m_Timer.Dispose()
-        For Each f As Form In m_Seen
-            If f.GetType().Name <> "MessageBoxForm" Then f.Dispose()
-        Next
         If m_Failure IsNot Nothing Then Throw New InvalidOperationException("OnDialog failed", m_Failure)
     End Sub
 End Class

@@ -70,8 +70,9 @@ Public Class WorkAreaTests
         Dim wallet As WalletEngine = TestSupport.CreateWallet("Access-1")
         Using answerer As New DialogAnswerer, frm As LorvoZa.frmWorkArea = TestSupport.OpenWorkArea()
             TestSupport.OpenWallet(frm, wallet, "Access-1")
+            Dim dialog As LorvoZa.frmAcquireClusterCoin = Nothing
             answerer.OnDialog = Sub(f)
-                                    Dim dialog As LorvoZa.frmAcquireClusterCoin = f
+                                    dialog = f
                                     dialog.txtClusterCoinID.Text = "CC-0401-MENU"
                                     Assert.True(TestSupport.Masks(dialog.txtClusterCoinPWD))
                                     dialog.txtClusterCoinPWD.Text = "wrong-key"
@@ -81,6 +82,7 @@ Public Class WorkAreaTests
                                 End Sub
             frm.tsmmAcquireClusterCoin.PerformClick()
             Assert.Equal({"No match found. Cluster Coin or Private KEY wrong. Retry!", "Operation complete successfully"}, answerer.Messages)
+            Assert.True(dialog.IsDisposed)
             Assert.Equal("100", frm.savMain.CurrentWallet.Data.BalanceAvailable)
 
             ' A credit the view has not seen yet is shown by F5, pressed wherever the focus is.
@@ -107,7 +109,7 @@ Public Class WorkAreaTests
                                 End Sub
             frm.tsmmHelpInformation.PerformClick()
             Assert.NotNull(shown)
-            Assert.True(shown.IsDisposed OrElse Not shown.Visible)
+            Assert.True(shown.IsDisposed)
         End Using
     End Sub
 
